@@ -89,7 +89,7 @@ Public Class Frm_Login
             If VerV < VerV1 Then
                 MsgResult = MessageBox.Show("发现新版本，是否现在升级？", "提示", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                 If MsgResult = vbYes Then
-                    Process.Start(Application.StartupPath & "/HCupdate.exe")
+                    Process.Start(Application.StartupPath & "/HCUpdate.exe")
                     Me.Dispose()
                     End
                 End If

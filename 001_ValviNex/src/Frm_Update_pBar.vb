@@ -21,7 +21,7 @@ Public Class Frm_Update_pBar
         Try
             myWebclient = New WebClient()
             '异步到网上下载指定的文件到项目执行文件同目录       以上方法放到try catch中，用于网络中断，文件找不到等情况的处理
-            myWebclient.DownloadFileAsync(New Uri(Url + DownFile), DownFile)
+            myWebclient.DownloadFileAsync(New Uri(Url + DownFile), DownPath + DownFile)
         Catch ex As Exception  '如果有异常
             Timer1.Enabled = False
             MsgBox(ex.Message, MsgBoxStyle.OkOnly, "提示")

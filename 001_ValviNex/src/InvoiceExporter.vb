@@ -9,9 +9,6 @@ Public Class InvoiceExporter
     Public Sub New(inumber As String, dnumber As String)
         _inumber = inumber
         _dnumber = dnumber
-        ' EPPlus refuses to run until a license context is set, and this setting applies to the
-        ' whole process.
-        ExcelPackage.LicenseContext = LicenseContext.Commercial
     End Sub
     
     Public Sub ExportInvoicesToExcel()

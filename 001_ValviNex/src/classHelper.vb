@@ -28,7 +28,7 @@ Public Class DataGridHelper
             dbGrid.Columns(i).AutoSizeMode = DataGridViewAutoSizeColumnMode.None
             dbGrid.Columns(i).Width = myWidth(i) + 20 ' Thiết lập chiều rộng mới
         Next
-        dbGrid.DefaultCellStyle.SelectionBackColor = PF_Color()
+        dbGrid.DefaultCellStyle.SelectionBackColor = PF_Color
     End Sub
 
 End Class

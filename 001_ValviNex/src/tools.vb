@@ -18,12 +18,9 @@ Public Class Class_ReadExcel
 
             Dim mm As New Class_Encrypted
             Dim n As Integer '控制导入数量
-            ' EPPlus requires the license context to be set before the first ExcelPackage is
-            ' created.
-            ExcelPackage.LicenseContext = LicenseContext.Commercial
 
             Using package As New ExcelPackage(New FileInfo(filePath))
-                Dim worksheet As ExcelWorksheet = package.Workbook.Worksheets(0)
+                Dim worksheet As ExcelWorksheet = package.Workbook.Worksheets(1)
                 ' The existing row count is taken before any rows are added, so imported rows are
                 ' appended after them.
                 Dim drows As Integer = dbgrid.Rows.Count
