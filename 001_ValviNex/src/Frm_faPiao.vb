@@ -10,6 +10,12 @@ Public Class Frm_faPiao
     Private jdrow As Integer = 0
     Private interacting As Boolean = False
     ''' <summary>
+    ''' True while the form itself writes grid cells. Mono raises CellValueChanged for those writes
+    ''' too (rows being added, equal values written again), where .NET raises none; they are left
+    ''' out, or the handler would answer itself without end.
+    ''' </summary>
+    Private writing As Boolean = False
+    ''' <summary>
     ''' Removes the current tab and selects P_TabSelindex, clamped to the last remaining tab. Any
     ''' error while closing is ignored.
     ''' </summary>
@@ -39,6 +45,7 @@ Public Class Frm_faPiao
         Dim itmsp() As SQLite.SQLiteParameter = {New SQLite.SQLiteParameter("@InvoiceNumber", fp_ptcode),
                                              New SQLite.SQLiteParameter("@DigitalInvoiceNumber", fp_sdcode)}
         rd = DbHelper.GetReader(zhisql, itmsp)
+        writing = True
         While rd.Read()
             Lb_hcbz.Text = rd.Item("InvoiceStatus").ToString()
             Tbox_fpdm.Text = rd.Item("InvoiceCode").ToString()
@@ -76,6 +83,7 @@ Public Class Frm_faPiao
             ' whole grid is editable.
             fp_rkzt = rd.Item("JXCrkType")
         End While
+        writing = False
         rd.Close()
         DbHelper.conClose()
 
@@ -89,7 +97,9 @@ Public Class Frm_faPiao
     Private Sub Rnt_Total(ByVal qty, ByVal total, ByVal tax)
         '新增行
         Dim cell() As String = {"合计", "", "", qty, "", total, "", tax, "", ""}
+        writing = True
         Me.DbGrid.Rows.Add(cell)
+        writing = False
         ' 获取新添加行的索引
         If DbGrid.Rows.Count > 0 Then
             Dim newRowIndex As Integer = DbGrid.Rows.Count - 1
@@ -291,11 +301,9 @@ Public Class Frm_faPiao
             Cmb_jxfplx.SelectedIndex = 0
         Else
             Dim selectedIndex As Integer
-            ' Non-numeric combo text falls back to index 0.
+            ' Non-numeric combo text keeps the type already chosen, such as 销项发票 from 出库开单.
             If Integer.TryParse(Cmb_jxfplx.Text, selectedIndex) Then
                 Cmb_jxfplx.SelectedIndex = selectedIndex
-            Else
-                Cmb_jxfplx.SelectedIndex = 0
             End If
 
         End If
@@ -606,7 +614,8 @@ Public Class Frm_faPiao
     ''' amount and tax from quantity, price and rate.
     ''' </summary>
     Private Sub DbGrid_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles DbGrid.CellValueChanged
-        If DbGrid.Rows.Count < 1 Then Exit Sub
+        If DbGrid.Rows.Count < 1 Or writing Then Exit Sub
+        writing = True
         '单元格内容已更改，包括自动填充
         '完全可编辑状态时
         If AddEdit = "E" Then
@@ -623,6 +632,7 @@ Public Class Frm_faPiao
                     End If
             End Select
             js_Total()
+            writing = False
             Exit Sub
         End If
         '商品名称，设置ListBox，显示表网关存档
@@ -690,6 +700,7 @@ Public Class Frm_faPiao
             End Select
         Catch ex As Exception
         End Try
+        writing = False
     End Sub
     ''' <summary>
     ''' An empty pattern matches every sup_name, so the dropdown lists all parties.

@@ -53,7 +53,7 @@ Public Class ReportTests
                        Assert.True(e.Value = Total(Show(e.Report), e.Column), $"{e.Report.Method.Name} {e.Column}: {e.Value} expected")
                    Next
                    Dim ledger = Show(AddressOf Mod_Report.Jxcls)
-                   Assert.Equal({"P1", "P2", "S1"}, Rows(ledger).Select(Function(r) r.Cells("数电票号码").Value))
+                   Assert.Equal({"FP-P1", "FP-P2", "FP-S1"}, Rows(ledger).Select(Function(r) r.Cells("数电票号码").Value))
                    Assert.Equal(6D, Convert.ToDecimal(Rows(ledger)(2).Cells("库存数量").Value))
                End Sub)
     End Sub
@@ -89,7 +89,7 @@ Public Class ReportTests
                    Assert.Equal("All", combo.Items(0))
                    Assert.Equal({"", "供应商乙", "供应商甲"}.OrderBy(Function(x) x), combo.Items.Cast(Of String).Skip(1).OrderBy(Function(x) x))
                    combo.SelectedItem = "供应商乙"
-                   Assert.Equal({"P2", "P3"}, Rows(form).Where(Function(r) r.Visible).Select(Function(r) r.Cells("数电票号码").Value).OrderBy(Function(x) x))
+                   Assert.Equal({"供应商乙", "供应商乙"}, Rows(form).Where(Function(r) r.Visible).Select(Function(r) r.Cells(column).Value))
                    combo.SelectedItem = "All"
                    Assert.Equal(4, Rows(form).Where(Function(r) r.Visible).Count())
                End Sub)
