@@ -1,9 +1,13 @@
 ''' <summary>The purchase and sales pages: counts, links, Excel import and invoice management.</summary>
 Public Class PurchaseSalesTests
 
+    ''' <summary>Opens the page and waits for its counts, which share the program's one connection.</summary>
     Private Shared Function Page(Of T As Form)(main As Frm_Main, button As Button) As T
         button.PerformClick()
-        Return main.TabPage1.Controls(0)
+        Dim form As Form = main.TabPage1.Controls(0)
+        Dim last As Label = form.Controls.Find(If(TypeOf form Is Frm_M_JX, "LBXX_jxfprksd", "LBXX_xxfprkdp"), True).Single()
+        WaitFor(Function() last.Text.EndsWith("张"), "page counts")
+        Return form
     End Function
 
     Private Shared Function Opened(main As Frm_Main, link As LinkLabel) As Form
@@ -18,7 +22,7 @@ Public Class PurchaseSalesTests
                    Dim main = LoginNewBook()
                    Seed.Book()
                    Dim jx = Page(Of Frm_M_JX)(main, main.Button1)
-                   WaitFor(Function() jx.LBXX_jxfprksd.Text = "入库的数电进项发票数量：(2)张", jx.LBXX_jxfprksd.Text)
+                   Assert.Equal("入库的数电进项发票数量：(2)张", jx.LBXX_jxfprksd.Text)
                    Assert.Equal("取得的纸质进项发票数量：(1)张", jx.LBXX_jxfpz.Text)
                    Assert.Equal("取得的数电进项发票数量：(3)张", jx.LBXX_jxfpsd.Text)
                    Assert.Equal("入库的纸质进项发票数量：(0)张", jx.LBXX_jxfprk.Text)
@@ -40,7 +44,7 @@ Public Class PurchaseSalesTests
                    Dim main = LoginNewBook()
                    Seed.Book()
                    Dim xx = Page(Of Frm_M_XX)(main, main.Button2)
-                   WaitFor(Function() xx.LBXX_xxfprkdp.Text = "入库的数电销项发票数量：(1)张", xx.LBXX_xxfprkdp.Text)
+                   Assert.Equal("入库的数电销项发票数量：(1)张", xx.LBXX_xxfprkdp.Text)
                    Assert.Equal("取得的纸质销项发票数量：(0)张", xx.LBXX_xxfpzp.Text)
                    Assert.Equal("取得的数电销项发票数量：(1)张", xx.LBXX_xxfpdp.Text)
                    Assert.Equal("入库的纸质销项发票数量：(0)张", xx.LBXX_xxfprkzp.Text)
