@@ -21,11 +21,11 @@ Public Class Frm_M_XT
     Public Sub lbxx()
         Try
             Call conOpen()
-            ' Only ids longer than one character are counted. Customers and suppliers are told
+            ' Only names longer than one character are counted. Customers and suppliers are told
             ' apart by cust_code.
-            Dim khsl As Integer = ExecuteScalar("select COUNT(custvip_id) from ar_supcustvip where cust_code='CUST' and LENGTH(custvip_id)>1")
+            Dim khsl As Integer = ExecuteScalar("select COUNT(custvip_id) from ar_supcustvip where cust_code='CUST' and LENGTH(sup_name)>1")
             UpdateLabel(LBXX_khsl, "客户数量：(" & khsl & ")")
-            khsl = ExecuteScalar("select COUNT(custvip_id) from ar_supcustvip where cust_code='SUP' and LENGTH(custvip_id)>1")
+            khsl = ExecuteScalar("select COUNT(custvip_id) from ar_supcustvip where cust_code='SUP' and LENGTH(sup_name)>1")
             UpdateLabel(LBXX_gyssl, "供应商数量：(" & khsl & ")")
             khsl = ExecuteScalar("select COUNT(item_name) from ar_item_info where  LENGTH(item_name)>1")
             UpdateLabel(LBXX_Spsl, "应税货物及商品数量：(" & khsl & ")")

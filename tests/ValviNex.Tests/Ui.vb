@@ -118,6 +118,8 @@ Friend Module Ui
         If handler.Value Is Nothing Then Return
         handlers.Remove(handler)
         handled.Add(top)
+        ' A dialog that the code shows again (the same instance) is handed over again.
+        AddHandler top.FormClosed, Sub() handled.Remove(top)
         top.BeginInvoke(Sub()
                             Try
                                 handler.Value.Invoke(top)
