@@ -129,7 +129,7 @@ Public Class Form1
 
                 Else
                     Dim iret As Long
-                    iret = Shell("7z.exe" + " x -y -aoa  " & """" & Replace(DownFile(0).File, """", "") & """", AppWinStyle.Hide)
+                    iret = Shell("""" & Application.StartupPath & "/7z.exe"" x -y -aoa  " & """" & Replace(DownFile(0).File, """", "") & """", AppWinStyle.Hide)
                     Threading.Thread.Sleep(1000)
                     Application.DoEvents()
                     Me.Label1.Text = "下载完成"
