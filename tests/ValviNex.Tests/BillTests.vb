@@ -5,12 +5,7 @@ Imports OfficeOpenXml
 Public Class BillTests
 
     Private Shared Function NewBill(main As Frm_Main, page As Button, link As String) As Frm_faPiao
-        page.PerformClick()
-        Dim form As Form = main.TabPage1.Controls(0)
-        Dim counts As Label = form.Controls.Find(If(TypeOf form Is Frm_M_JX, "LBXX_jxfprksd", "LBXX_xxfprkdp"), True).Single()
-        WaitFor(Function() counts.Text.EndsWith("张"), "page counts")
-        ClickLink(form.Controls.Find(link, True).Single())
-        Return main.TabControl.SelectedTab.Controls(0)
+        Return OpenLink(main, OpenPage(Of Form)(main, page).Controls.Find(link, True).Single())
     End Function
 
     Private Shared Function Open(main As Frm_Main, number As String, Optional paper As String = "") As Frm_faPiao

@@ -1,37 +1,22 @@
 ''' <summary>The purchase and sales pages: counts, links, Excel import and invoice management.</summary>
 Public Class PurchaseSalesTests
 
-    ''' <summary>Opens the page and waits for its counts, which share the program's one connection.</summary>
-    Private Shared Function Page(Of T As Form)(main As Frm_Main, button As Button) As T
-        button.PerformClick()
-        Dim form As Form = main.TabPage1.Controls(0)
-        Dim last As Label = form.Controls.Find(If(TypeOf form Is Frm_M_JX, "LBXX_jxfprksd", "LBXX_xxfprkdp"), True).Single()
-        WaitFor(Function() last.Text.EndsWith("张"), "page counts")
-        Return form
-    End Function
-
-    Private Shared Function Opened(main As Frm_Main, link As LinkLabel) As Form
-        ClickLink(link)
-        Pump(100)
-        Return main.TabControl.SelectedTab.Controls(0)
-    End Function
-
     <Fact>
     Public Sub Purchase_page_counts_the_book_and_opens_its_screens()
         Ui.Run(Sub()
                    Dim main = LoginNewBook()
                    Seed.Book()
-                   Dim jx = Page(Of Frm_M_JX)(main, main.Button1)
+                   Dim jx = OpenPage(Of Frm_M_JX)(main, main.Button1)
                    Assert.Equal("入库的数电进项发票数量：(2)张", jx.LBXX_jxfprksd.Text)
                    Assert.Equal("取得的纸质进项发票数量：(1)张", jx.LBXX_jxfpz.Text)
                    Assert.Equal("取得的数电进项发票数量：(3)张", jx.LBXX_jxfpsd.Text)
                    Assert.Equal("入库的纸质进项发票数量：(0)张", jx.LBXX_jxfprk.Text)
 
-                   Assert.IsType(Of Frm_JXFP)(Opened(main, jx.LkLb_Cgls))
-                   Assert.Equal("进项发票", Opened(main, jx.LinkLabel45).Tag)
-                   Assert.Equal("进项发票", CType(Opened(main, jx.LKLb_Cgfkgl), Frm_faPiao).Cmb_jxfplx.Text)
+                   Assert.IsType(Of Frm_JXFP)(OpenLink(main, jx.LkLb_Cgls))
+                   Assert.Equal("进项发票", OpenLink(main, jx.LinkLabel45).Tag)
+                   Assert.Equal("进项发票", CType(OpenLink(main, jx.LKLb_Cgfkgl), Frm_faPiao).Cmb_jxfplx.Text)
                    For Each link In {jx.LinkLabel21, jx.LinkLabel24, jx.LinkLabel25}
-                       Assert.IsType(Of Frm_Report)(Opened(main, link))
+                       Assert.IsType(Of Frm_Report)(OpenLink(main, link))
                    Next
                    Assert.Equal({"进项发票导入", "进项发票查询", "发票", "采购明细表", "采购汇总表（商品）", "采购汇总表（单位）"},
                                 main.TabControl.TabPages.Cast(Of TabPage).Skip(1).Select(Function(t) t.Text.Trim()))
@@ -43,17 +28,17 @@ Public Class PurchaseSalesTests
         Ui.Run(Sub()
                    Dim main = LoginNewBook()
                    Seed.Book()
-                   Dim xx = Page(Of Frm_M_XX)(main, main.Button2)
+                   Dim xx = OpenPage(Of Frm_M_XX)(main, main.Button2)
                    Assert.Equal("入库的数电销项发票数量：(1)张", xx.LBXX_xxfprkdp.Text)
                    Assert.Equal("取得的纸质销项发票数量：(0)张", xx.LBXX_xxfpzp.Text)
                    Assert.Equal("取得的数电销项发票数量：(1)张", xx.LBXX_xxfpdp.Text)
                    Assert.Equal("入库的纸质销项发票数量：(0)张", xx.LBXX_xxfprkzp.Text)
 
-                   Assert.IsType(Of Frm_XXFP)(Opened(main, xx.LkLb_Cgls))
-                   Assert.Equal("销项发票", Opened(main, xx.LinkLabel45).Tag)
-                   Assert.Equal("销项发票", CType(Opened(main, xx.LinkLabel2), Frm_faPiao).Cmb_jxfplx.Text)
+                   Assert.IsType(Of Frm_XXFP)(OpenLink(main, xx.LkLb_Cgls))
+                   Assert.Equal("销项发票", OpenLink(main, xx.LinkLabel45).Tag)
+                   Assert.Equal("销项发票", CType(OpenLink(main, xx.LinkLabel2), Frm_faPiao).Cmb_jxfplx.Text)
                    For Each link In {xx.LinkLabel21, xx.LinkLabel24, xx.LinkLabel25}
-                       Assert.IsType(Of Frm_Report)(Opened(main, link))
+                       Assert.IsType(Of Frm_Report)(OpenLink(main, link))
                    Next
                    Assert.Equal({"销项发票导入", "销项发票查询", "发票", "销售明细表", "销售汇总表（商品）", "销售汇总表（单位）"},
                                 main.TabControl.TabPages.Cast(Of TabPage).Skip(1).Select(Function(t) t.Text.Trim()))
@@ -64,7 +49,7 @@ Public Class PurchaseSalesTests
     Public Sub Purchase_import_stores_lines_items_and_sellers()
         Ui.Run(Sub()
                    Dim main = LoginNewBook()
-                   Dim import = CType(Opened(main, Page(Of Frm_M_JX)(main, main.Button1).LkLb_Cgls), Frm_JXFP)
+                   Dim import = CType(OpenLink(main, OpenPage(Of Frm_M_JX)(main, main.Button1).LkLb_Cgls), Frm_JXFP)
                    PickFile(Sheet("进项", Line(Purchase, "FP-1", "2024-05-01", "供应商甲", "商品A", 3, 10),
                                   Line(Purchase, "FP-1", "2024-05-01", "供应商甲", "商品B", 1, 50),
                                   Line(Purchase, "FP-2", "2024-05-02", "供应商乙", "商品A", 2, 11)))
@@ -94,7 +79,7 @@ Public Class PurchaseSalesTests
     Public Sub Sales_import_stores_lines_and_buyers()
         Ui.Run(Sub()
                    Dim main = LoginNewBook()
-                   Dim import = CType(Opened(main, Page(Of Frm_M_XX)(main, main.Button2).LkLb_Cgls), Frm_XXFP)
+                   Dim import = CType(OpenLink(main, OpenPage(Of Frm_M_XX)(main, main.Button2).LkLb_Cgls), Frm_XXFP)
                    PickFile(Sheet("销项", Line(Sale, "FP-S1", "2024-05-01", "客户丙", "商品A", 3, 15),
                                   Line(Sale, "FP-S2", "2024-05-02", "客户丁", "商品A", 1, 15)))
                    import.Btn_Drfp.PerformClick()
@@ -111,8 +96,8 @@ Public Class PurchaseSalesTests
                    Dim main = LoginNewBook()
                    Seed.Book()
                    For Each kind In {(main.Button1, Purchase, 4, "供应商乙", 2, "FP-P1"), (main.Button2, Sale, 1, "客户丙", 1, "FP-S1")}
-                       Dim link = If(kind.Item2 = Purchase, Page(Of Frm_M_JX)(main, kind.Item1).LinkLabel45, Page(Of Frm_M_XX)(main, kind.Item1).LinkLabel45)
-                       Dim list = CType(Opened(main, link), Frm_FPMX)
+                       Dim link = If(kind.Item2 = Purchase, OpenPage(Of Frm_M_JX)(main, kind.Item1).LinkLabel45, OpenPage(Of Frm_M_XX)(main, kind.Item1).LinkLabel45)
+                       Dim list = CType(OpenLink(main, link), Frm_FPMX)
                        list.DTP_Date1.Value = #1/1/2024#
                        list.DTP_Date2.Value = #12/31/2024#
                        list.Button_quer.PerformClick()

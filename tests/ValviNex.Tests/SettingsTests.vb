@@ -1,19 +1,6 @@
 ''' <summary>The settings page: counts, products, merging, parties, batch rename, cancel posting, reset.</summary>
 Public Class SettingsTests
 
-    Private Shared Function SettingsPage(main As Frm_Main) As Frm_M_XT
-        main.Button5.PerformClick()
-        Dim page As Frm_M_XT = main.TabPage1.Controls(0)
-        WaitFor(Function() page.LBXX_Spsl.Text.StartsWith("应税货物"), "settings counts")
-        Return page
-    End Function
-
-    Private Shared Function Opened(main As Frm_Main, link As LinkLabel) As Form
-        ClickLink(link)
-        Pump(100)
-        Return main.TabControl.SelectedTab.Controls(0)
-    End Function
-
     ''' <summary>Seed.Book, with 商品C on two unposted purchase lines.</summary>
     Private Shared Function BookWithC() As Frm_Main
         Dim main = LoginNewBook()
@@ -30,7 +17,8 @@ Public Class SettingsTests
     <Fact>
     Public Sub Settings_page_counts_customers_suppliers_and_items()
         Ui.Run(Sub()
-                   Dim page = SettingsPage(BookWithC())
+                   Dim main = BookWithC()
+                   Dim page = OpenPage(Of Frm_M_XT)(main, main.Button5)
                    Assert.Equal("客户数量：(1)", page.LBXX_khsl.Text)
                    Assert.Equal("供应商数量：(2)", page.LBXX_gyssl.Text)
                    Assert.Equal("应税货物及商品数量：(3)", page.LBXX_Spsl.Text)
@@ -41,7 +29,7 @@ Public Class SettingsTests
     Public Sub Products_list_marks_unposted_names_searches_and_opens_the_merge_for_each_name()
         Ui.Run(Sub()
                    Dim main = BookWithC()
-                   Dim products = CType(Opened(main, SettingsPage(main).LKLB_Supgl), Frm_HPPP)
+                   Dim products = CType(OpenLink(main, OpenPage(Of Frm_M_XT)(main, main.Button5).LKLB_Supgl), Frm_HPPP)
                    Assert.Equal({"商品A", "商品B", "商品C"}, Names(products.DbGrid))
                    Assert.Equal({False, False, True}, products.DbGrid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.DefaultCellStyle.ForeColor = Color.Red))
                    products.TextBox_quer.Text = "C"
@@ -73,7 +61,7 @@ Public Class SettingsTests
     Public Sub Merge_renames_the_listed_invoices_and_refuses_same_or_posted_names()
         Ui.Run(Sub()
                    Dim main = BookWithC()
-                   Dim products = CType(Opened(main, SettingsPage(main).LKLB_Supgl), Frm_HPPP)
+                   Dim products = CType(OpenLink(main, OpenPage(Of Frm_M_XT)(main, main.Button5).LKLB_Supgl), Frm_HPPP)
                    Ui.When(Of Frm_TItem)(Sub(merge)
                                              merge.TB_Combox.Text = "商品X"
                                              merge.Btn_BG.PerformClick()
@@ -113,7 +101,7 @@ Public Class SettingsTests
     Public Sub Parties_list_by_type_and_search_by_tax_ID_or_name()
         Ui.Run(Sub()
                    Dim main = BookWithC()
-                   Dim parties = CType(Opened(main, SettingsPage(main).LinkLabel2), Frm_SupCust)
+                   Dim parties = CType(OpenLink(main, OpenPage(Of Frm_M_XT)(main, main.Button5).LinkLabel2), Frm_SupCust)
                    Dim rows = Function() parties.DbGrid.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", r.Cells(0).Value, r.Cells(1).Value, r.Cells(2).Value))
                    Assert.Equal({"TAX-供应商甲|供应商甲|供应商", "TAX-供应商乙|供应商乙|供应商", "TAX-客户丙|客户丙|客户"}, rows())
                    parties.TextBox_quer.Text = "TAX-客户"
@@ -129,7 +117,7 @@ Public Class SettingsTests
     Public Sub Batch_rename_moves_names_and_renames_the_unposted_ones()
         Ui.Run(Sub()
                    Dim main = BookWithC()
-                   Dim rename = CType(Opened(main, SettingsPage(main).LinkLabel4), Frm_ItemGL)
+                   Dim rename = CType(OpenLink(main, OpenPage(Of Frm_M_XT)(main, main.Button5).LinkLabel4), Frm_ItemGL)
                    Assert.Equal({"商品A", "商品B", "商品C"}, Names(rename.DbGridY))
                    rename.DbGridY.ClearSelection()
                    rename.DbGridY.Rows(0).Selected = True
@@ -163,7 +151,7 @@ Public Class SettingsTests
                                             Answers.Enqueue(DialogResult.Yes)
                                             cancel.Button_quer.PerformClick()
                                         End Sub)
-                   ClickLink(SettingsPage(main).LinkLabel5)
+                   ClickLink(OpenPage(Of Frm_M_XT)(main, main.Button5).LinkLabel5)
                    Assert.Contains("取消入库成功！", Messages)
                    Assert.Equal("FP-P1,FP-P2", Scalar("select group_concat(DigitalInvoiceNumber) from da_jxc_daysum"))
                    Assert.Equal(0L, Scalar("select JXCrkType from Invoices where DigitalInvoiceNumber = 'FP-S1'"))
@@ -189,7 +177,7 @@ Public Class SettingsTests
                                             reset.Button_quer.PerformClick()
                                             reset.Button1.PerformClick()
                                         End Sub)
-                   ClickLink(SettingsPage(main).LinkLabel6)
+                   ClickLink(OpenPage(Of Frm_M_XT)(main, main.Button5).LinkLabel6)
                    Assert.Contains("系统已重置数据！", Messages)
                    Assert.Equal("0,5,3,0", counts())
                End Sub)

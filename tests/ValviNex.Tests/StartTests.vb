@@ -137,12 +137,13 @@ Public Class StartTests
                    Assert.Equal("  操作员：admin", main.Lb_User.Text)
 
                    Dim modules = {(main.Button1, GetType(Frm_M_JX)), (main.Button2, GetType(Frm_M_XX)), (main.Button3, GetType(Frm_M_KC)),
-                                  (main.Button4, GetType(Frm_M_CW)), (main.Button5, GetType(Frm_M_XT))}
+                                  (main.Button5, GetType(Frm_M_XT))}
                    For Each m In modules
-                       Fire(m.Item1, "OnClick", EventArgs.Empty)
-                       Pump()
-                       Assert.IsType(m.Item2, main.TabPage1.Controls(0))
+                       Assert.IsType(m.Item2, OpenPage(Of Form)(main, m.Item1))
                    Next
+                   ' The hidden fourth button's page counts nothing.
+                   Fire(main.Button4, "OnClick", EventArgs.Empty)
+                   Assert.IsType(Of Frm_M_CW)(main.TabPage1.Controls(0))
 
                    Ui.When(Of Frm_UserPassword)(
                        Sub(p)

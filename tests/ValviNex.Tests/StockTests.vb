@@ -1,35 +1,21 @@
 ''' <summary>The stock page: counts, links, posting invoices to stock and the posted invoices.</summary>
 Public Class StockTests
 
-    ''' <summary>Opens the page and waits for its counts, which share the program's one connection.</summary>
-    Private Shared Function StockPage(main As Frm_Main) As Frm_M_KC
-        main.Button3.PerformClick()
-        Dim page As Frm_M_KC = main.TabPage1.Controls(0)
-        WaitFor(Function() page.LBXX_Fprksj.Text <> "发票已入库至：", "stock counts")
-        Return page
-    End Function
-
-    Private Shared Function Opened(main As Frm_Main, link As LinkLabel) As Form
-        ClickLink(link)
-        Pump(100)
-        Return main.TabControl.SelectedTab.Controls(0)
-    End Function
-
     <Fact>
     Public Sub Stock_page_counts_the_book_and_opens_its_screens()
         Ui.Run(Sub()
                    Dim main = LoginNewBook()
                    Seed.Book()
-                   Dim kc = StockPage(main)
+                   Dim kc = OpenPage(Of Frm_M_KC)(main, main.Button3)
                    Assert.Equal("库存数量：(11)", kc.LBXX_kcsl.Text)
                    Assert.Equal("库存金额（不含税）：(160)", kc.LBXX_kcje.Text)
                    Assert.Equal("发票已入库至：(2024-03-05)", kc.LBXX_Fprksj.Text)
 
-                   Assert.IsType(Of Frm_yljxc)(Opened(main, kc.LkLb_Cgls))
-                   Assert.IsType(Of Frm_JXCKC)(Opened(main, kc.LKLb_Cgrkd))
-                   Assert.IsType(Of Frm_jxccxwrk)(Opened(main, kc.LinkLabel2))
+                   Assert.IsType(Of Frm_yljxc)(OpenLink(main, kc.LkLb_Cgls))
+                   Assert.IsType(Of Frm_JXCKC)(OpenLink(main, kc.LKLb_Cgrkd))
+                   Assert.IsType(Of Frm_jxccxwrk)(OpenLink(main, kc.LinkLabel2))
                    For Each link In {kc.LinkLabel21, kc.LinkLabel24, kc.LinkLabel1, kc.LinkLabel9, kc.LinkLabel3, kc.LinkLabel4, kc.LinkLabel5, kc.LinkLabel6, kc.LinkLabel7, kc.LinkLabel8}
-                       Assert.IsType(Of Frm_Report)(Opened(main, link))
+                       Assert.IsType(Of Frm_Report)(OpenLink(main, link))
                    Next
                    Assert.Equal({"发票入库", "入库发票管理", "未入库库存余额表", "库存余额表", "进销存流水", "库存加权余额表", "原始未入库库存余额表",
                                  "采购明细表", "采购汇总表（商品）", "采购汇总表（单位）", "销售明细表", "销售汇总表（商品）", "销售汇总表（单位）"},
@@ -46,7 +32,7 @@ Public Class StockTests
                           Line(Purchase, "FP-9", "2024-01-21", "供应商甲", "商品A", 1, 10, "已作废"),
                           Line(Purchase, "FP-3", "2024-03-01", "供应商甲", "商品A", 1, 10))
                    Import(Sale, Line(Sale, "FP-4", "2024-01-25", "客户丙", "商品A", 5, 16))
-                   Dim posting = CType(Opened(main, StockPage(main).LkLb_Cgls), Frm_yljxc)
+                   Dim posting = CType(OpenLink(main, OpenPage(Of Frm_M_KC)(main, main.Button3).LkLb_Cgls), Frm_yljxc)
                    posting.DTP_Date1.Value = #1/31/2024#
                    Assert.Equal({"FP-1", "FP-2", "FP-4"}, posting.DbGrid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("数电票号码").Value))
 
@@ -66,7 +52,7 @@ Public Class StockTests
         Ui.Run(Sub()
                    Dim main = LoginNewBook()
                    Seed.Book()
-                   Dim posted = CType(Opened(main, StockPage(main).LKLb_Cgrkd), Frm_JXCKC)
+                   Dim posted = CType(OpenLink(main, OpenPage(Of Frm_M_KC)(main, main.Button3).LKLb_Cgrkd), Frm_JXCKC)
                    posted.DTP_Date1.Value = #1/1/2024#
                    posted.DTP_Date2.Value = #12/31/2024#
                    posted.Button_quer.PerformClick()

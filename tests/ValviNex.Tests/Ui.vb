@@ -211,6 +211,41 @@ Friend Module Ui
         config.Btn_save.PerformClick()
     End Sub
 
+    ''' <summary>Opens a module page from its button in the main window, once its counts show.</summary>
+    Public Function OpenPage(Of T As Form)(main As Frm_Main, button As Button) As T
+        Fire(button, "OnClick", EventArgs.Empty)
+        Dim page As T = main.TabPage1.Controls(0)
+        WaitForCounts(page)
+        Return page
+    End Function
+
+    ''' <summary>Clicks a link of a page; returns the screen that it opened in a new tab.</summary>
+    Public Function OpenLink(main As Frm_Main, link As LinkLabel) As Form
+        ClickLink(link)
+        Pump(100)
+        Return main.TabControl.SelectedTab.Controls(0)
+    End Function
+
+    ''' <summary>
+    ''' Waits until a page shows the counts (labels LBXX_) that it reads on a pool thread: they
+    ''' share the program's one connection, which the page closes after the last one.
+    ''' </summary>
+    Public Sub WaitForCounts(page As Form)
+        Dim labels = Descendants(page).OfType(Of Label).Where(Function(l) l.Name.StartsWith("LBXX_")).ToList()
+        Dim before As New Dictionary(Of String, String)
+        Using designed = CType(Activator.CreateInstance(page.GetType()), Form)
+            For Each l In labels
+                before(l.Name) = designed.Controls.Find(l.Name, True).Single().Text
+            Next
+        End Using
+        WaitFor(Function() labels.All(Function(l) l.Text <> before(l.Name)), "the counts of " & page.Name)
+        Pump(100)
+    End Sub
+
+    Private Function Descendants(control As Control) As IEnumerable(Of Control)
+        Return control.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(Descendants(c)))
+    End Function
+
     ''' <summary>Logs in to the book as the operator; returns the main window.</summary>
     Public Function Login(book As String, Optional user As String = "admin", Optional password As String = "") As Frm_Main
         Dim form = ShowLogin()
@@ -218,7 +253,7 @@ Friend Module Ui
         form.Tbox_UserName.Text = user
         form.Tbox_Password.Text = password
         form.Btn_OK.PerformClick()
-        Pump(500)
+        If MainForm().Visible Then WaitForCounts(MainForm().TabPage1.Controls(0))
         Return MainForm()
     End Function
 

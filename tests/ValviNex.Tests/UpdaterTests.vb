@@ -20,8 +20,9 @@ Public Class UpdaterTests
     End Function
 
     Private Shared Function Run(tool As String, ParamArray args() As String) As String
-        Dim p = Process.Start(New ProcessStartInfo(tool, String.Join(" ", args)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim p = Process.Start(New ProcessStartInfo(tool, String.Join(" ", args)) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
         Dim output = p.StandardOutput.ReadToEnd()
+        p.StandardError.ReadToEnd()
         p.WaitForExit()
         Return output
     End Function
