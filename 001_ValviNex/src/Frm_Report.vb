@@ -20,7 +20,7 @@ Public Class Frm_Report
         Return Tag.ToString
     End Function
 
-    Private Sub loaditem()
+    Protected Overridable Sub loaditem()
         Try
             conOpen()
             Dim prm() As SQLiteParameter = {

@@ -75,10 +75,6 @@ Public Class Class_DataGridViewFilter
         currentComboBox = filterComboBox
     End Sub
     Private Sub ApplyFilter(ByVal columnIndex As Integer, ByVal filterValue As String)
-        ' The current row cannot be hidden, so the current cell moves to a row that stays.
-        Dim keep As DataGridViewRow = DbGrid.Rows.Cast(Of DataGridViewRow).First(Function(r) Not r.IsNewRow AndAlso (filterValue = "All" Or r.Cells(columnIndex).Value.ToString() = filterValue))
-        keep.Visible = True
-        DbGrid.CurrentCell = keep.Cells(columnIndex)
         For Each row As DataGridViewRow In DbGrid.Rows
             If Not row.IsNewRow Then
                 Dim cellValue As String = row.Cells(columnIndex).Value.ToString()
