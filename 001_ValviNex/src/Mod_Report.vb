@@ -1,7 +1,9 @@
 Module Mod_Report
     ''' <summary>
     ''' Shared by every sub. Each sub overwrites it just before calling Frm_Show, so its value only
-    ''' matters for that one call.
+    ''' matters for that one call. A sum or expression column has no declared type, so the grid
+    ''' takes its type from the first row's value, and a whole number there rounds every later row:
+    ''' such columns use TOTAL or CAST AS REAL, which always give a real number.
     ''' </summary>
     Dim strsql As String
     Public Sub kccx()
@@ -47,8 +49,9 @@ Module Mod_Report
         ' Built straight from Invoices. Voided invoices are excluded, and so are rows whose
         ' InvoiceStatus is NULL, since <> against NULL is never true. Purchase (进项发票) and sales
         ' (销项发票) lines are split by CASE inside one pass per TItem_name. The unit cost is purchase
-        ' amount divided by purchase quantity for the period, and cost of sales, gross profit and
-        ' stock value all derive from it. Example: buy 10 for 50 and sell 4 for 40. Unit cost is
+        ' amount (a real TOTAL, so no integer division) divided by purchase quantity for the
+        ' period, and cost of sales, gross profit and stock value all derive from it.
+        ' Example: buy 10 for 50 and sell 4 for 40. Unit cost is
         ' 5, cost 20, profit 20, stock 6 and stock value 30. An item with no purchases in the
         ' period divides by zero, which SQLite turns into NULL. Its average, cost, profit and
         ' stock value are then NULL, and the total's SUMs skip them. The total row has no GROUP BY
@@ -56,15 +59,15 @@ Module Mod_Report
         ' ALL takes the names from the first SELECT.
         strsql = "WITH BaseData AS ( SELECT 
                     TItem_name AS 应税货物,
-                    SUM(CASE WHEN JXCodeName = '进项发票' THEN Quantity ELSE 0 END) AS 入库数量,
-                    SUM(CASE WHEN JXCodeName = '进项发票' THEN Amount ELSE 0 END) / SUM(CASE WHEN JXCodeName = '进项发票' THEN Quantity ELSE 0 END) AS 入库均价,
-                    SUM(CASE WHEN JXCodeName = '进项发票' THEN Amount ELSE 0 END) AS 入库金额,
-                    SUM(CASE WHEN JXCodeName = '销项发票' THEN Quantity ELSE 0 END) AS 出库数量,
-                    SUM(CASE WHEN JXCodeName = '进项发票' THEN Quantity ELSE 0 END)- SUM(CASE WHEN JXCodeName = '销项发票' THEN Quantity ELSE 0 END) AS 库存数量,
-                    (SUM(CASE WHEN JXCodeName = '进项发票' THEN Amount ELSE 0 END) / SUM(CASE WHEN JXCodeName = '进项发票' THEN Quantity ELSE 0 END))* SUM(CASE WHEN JXCodeName = '销项发票' THEN Quantity ELSE 0 END) AS 出库成本,
-                    SUM(CASE WHEN JXCodeName = '销项发票' THEN Amount ELSE 0 END) AS 出库金额,
-                    SUM(CASE WHEN JXCodeName = '销项发票' THEN Amount ELSE 0 END)-((SUM(CASE WHEN JXCodeName = '进项发票' THEN Amount ELSE 0 END) / SUM(CASE WHEN JXCodeName = '进项发票' THEN Quantity ELSE 0 END))* SUM(CASE WHEN JXCodeName = '销项发票' THEN Quantity ELSE 0 END)) as 出库毛利,
-                    (SUM(CASE WHEN JXCodeName = '进项发票' THEN Amount ELSE 0 END) / SUM(CASE WHEN JXCodeName = '进项发票' THEN Quantity ELSE 0 END))*(SUM(CASE WHEN JXCodeName = '进项发票' THEN Quantity ELSE 0 END)- SUM(CASE WHEN JXCodeName = '销项发票' THEN Quantity ELSE 0 END)) as 库存金额
+                    TOTAL(CASE WHEN JXCodeName = '进项发票' THEN Quantity ELSE 0 END) AS 入库数量,
+                    TOTAL(CASE WHEN JXCodeName = '进项发票' THEN Amount ELSE 0 END) / TOTAL(CASE WHEN JXCodeName = '进项发票' THEN Quantity ELSE 0 END) AS 入库均价,
+                    TOTAL(CASE WHEN JXCodeName = '进项发票' THEN Amount ELSE 0 END) AS 入库金额,
+                    TOTAL(CASE WHEN JXCodeName = '销项发票' THEN Quantity ELSE 0 END) AS 出库数量,
+                    TOTAL(CASE WHEN JXCodeName = '进项发票' THEN Quantity ELSE 0 END)- TOTAL(CASE WHEN JXCodeName = '销项发票' THEN Quantity ELSE 0 END) AS 库存数量,
+                    (TOTAL(CASE WHEN JXCodeName = '进项发票' THEN Amount ELSE 0 END) / TOTAL(CASE WHEN JXCodeName = '进项发票' THEN Quantity ELSE 0 END))* TOTAL(CASE WHEN JXCodeName = '销项发票' THEN Quantity ELSE 0 END) AS 出库成本,
+                    TOTAL(CASE WHEN JXCodeName = '销项发票' THEN Amount ELSE 0 END) AS 出库金额,
+                    TOTAL(CASE WHEN JXCodeName = '销项发票' THEN Amount ELSE 0 END)-((TOTAL(CASE WHEN JXCodeName = '进项发票' THEN Amount ELSE 0 END) / TOTAL(CASE WHEN JXCodeName = '进项发票' THEN Quantity ELSE 0 END))* TOTAL(CASE WHEN JXCodeName = '销项发票' THEN Quantity ELSE 0 END)) as 出库毛利,
+                    (TOTAL(CASE WHEN JXCodeName = '进项发票' THEN Amount ELSE 0 END) / TOTAL(CASE WHEN JXCodeName = '进项发票' THEN Quantity ELSE 0 END))*(TOTAL(CASE WHEN JXCodeName = '进项发票' THEN Quantity ELSE 0 END)- TOTAL(CASE WHEN JXCodeName = '销项发票' THEN Quantity ELSE 0 END)) as 库存金额
                 FROM Invoices
                 WHERE date(InvoiceDate) >= date(@NowDate)  
                       And Date(InvoiceDate) <= Date(@EndDate)  
@@ -96,15 +99,15 @@ Module Mod_Report
         ' 应税货物名称, but the first SELECT's names win, so the column still lines up.
         strsql = "WITH BaseData AS (SELECT 
                     GoodsOrTaxableService AS 应税货物名称,
-                    SUM(CASE WHEN JXCodeName = '进项发票' THEN Quantity ELSE 0 END) AS 入库数量,
-                    SUM(CASE WHEN JXCodeName = '进项发票' THEN Amount ELSE 0 END) / SUM(CASE WHEN JXCodeName = '进项发票' THEN Quantity ELSE 0 END) AS 入库均价,
-                    SUM(CASE WHEN JXCodeName = '进项发票' THEN Amount ELSE 0 END) AS 入库金额,
-                    SUM(CASE WHEN JXCodeName = '销项发票' THEN Quantity ELSE 0 END) AS 出库数量,
-                    SUM(CASE WHEN JXCodeName = '进项发票' THEN Quantity ELSE 0 END)- SUM(CASE WHEN JXCodeName = '销项发票' THEN Quantity ELSE 0 END) AS 库存数量,
-                    (SUM(CASE WHEN JXCodeName = '进项发票' THEN Amount ELSE 0 END) / SUM(CASE WHEN JXCodeName = '进项发票' THEN Quantity ELSE 0 END))* SUM(CASE WHEN JXCodeName = '销项发票' THEN Quantity ELSE 0 END) AS 出库成本,
-                    SUM(CASE WHEN JXCodeName = '销项发票' THEN Amount ELSE 0 END) AS 出库金额,
-                    SUM(CASE WHEN JXCodeName = '销项发票' THEN Amount ELSE 0 END)-((SUM(CASE WHEN JXCodeName = '进项发票' THEN Amount ELSE 0 END) / SUM(CASE WHEN JXCodeName = '进项发票' THEN Quantity ELSE 0 END))* SUM(CASE WHEN JXCodeName = '销项发票' THEN Quantity ELSE 0 END)) as 出库毛利,
-                    (SUM(CASE WHEN JXCodeName = '进项发票' THEN Amount ELSE 0 END) / SUM(CASE WHEN JXCodeName = '进项发票' THEN Quantity ELSE 0 END))*(SUM(CASE WHEN JXCodeName = '进项发票' THEN Quantity ELSE 0 END)- SUM(CASE WHEN JXCodeName = '销项发票' THEN Quantity ELSE 0 END)) as 库存金额
+                    TOTAL(CASE WHEN JXCodeName = '进项发票' THEN Quantity ELSE 0 END) AS 入库数量,
+                    TOTAL(CASE WHEN JXCodeName = '进项发票' THEN Amount ELSE 0 END) / TOTAL(CASE WHEN JXCodeName = '进项发票' THEN Quantity ELSE 0 END) AS 入库均价,
+                    TOTAL(CASE WHEN JXCodeName = '进项发票' THEN Amount ELSE 0 END) AS 入库金额,
+                    TOTAL(CASE WHEN JXCodeName = '销项发票' THEN Quantity ELSE 0 END) AS 出库数量,
+                    TOTAL(CASE WHEN JXCodeName = '进项发票' THEN Quantity ELSE 0 END)- TOTAL(CASE WHEN JXCodeName = '销项发票' THEN Quantity ELSE 0 END) AS 库存数量,
+                    (TOTAL(CASE WHEN JXCodeName = '进项发票' THEN Amount ELSE 0 END) / TOTAL(CASE WHEN JXCodeName = '进项发票' THEN Quantity ELSE 0 END))* TOTAL(CASE WHEN JXCodeName = '销项发票' THEN Quantity ELSE 0 END) AS 出库成本,
+                    TOTAL(CASE WHEN JXCodeName = '销项发票' THEN Amount ELSE 0 END) AS 出库金额,
+                    TOTAL(CASE WHEN JXCodeName = '销项发票' THEN Amount ELSE 0 END)-((TOTAL(CASE WHEN JXCodeName = '进项发票' THEN Amount ELSE 0 END) / TOTAL(CASE WHEN JXCodeName = '进项发票' THEN Quantity ELSE 0 END))* TOTAL(CASE WHEN JXCodeName = '销项发票' THEN Quantity ELSE 0 END)) as 出库毛利,
+                    (TOTAL(CASE WHEN JXCodeName = '进项发票' THEN Amount ELSE 0 END) / TOTAL(CASE WHEN JXCodeName = '进项发票' THEN Quantity ELSE 0 END))*(TOTAL(CASE WHEN JXCodeName = '进项发票' THEN Quantity ELSE 0 END)- TOTAL(CASE WHEN JXCodeName = '销项发票' THEN Quantity ELSE 0 END)) as 库存金额
                 FROM Invoices
                 WHERE date(InvoiceDate) >= date(@NowDate)  
                       And Date(InvoiceDate) <= Date(@EndDate)  
@@ -134,10 +137,12 @@ Module Mod_Report
         ' Weighted balance over a period. The opening figures come from the highest-flow_id row
         ' strictly before @NowDate. Movements are summed between the dates. The closing figures
         ' come from the highest-flow_id row up to @EndDate. The inward average returns 0 when the
-        ' period quantity is 0, so it never divides by zero. The FULL OUTER JOINs keep an item
-        ' present in any of the three sets. BaseData3 joins on COALESCE(b1, b2) so that items
+        ' period quantity is 0, so it never divides by zero; TOTAL makes it a real division. The
+        ' FULL OUTER JOINs keep an item present in any of the three sets. BaseData3 joins on
+        ' COALESCE(b1, b2) so that items
         ' missing from BaseData1 still match. The closing average is recomputed as amount over
-        ' quantity rather than read from K_UnitPrice: quantity 8 with amount 40 gives 5, and
+        ' quantity (CAST AS REAL, so 160 over 15 gives 10.67) rather than read from K_UnitPrice:
+        ' quantity 8 with amount 40 gives 5, and
         ' quantity 0 gives 0. The total repeats the same joins and sums the COALESCEd values, so a
         ' missing side counts as 0. Column names r_quantity and R_Quantity are the same to SQLite,
         ' which ignores identifier case.
@@ -169,7 +174,7 @@ Module Mod_Report
                     SUM(r_quantity) AS '本期入库数量',   
                     CASE   
                         WHEN SUM(r_quantity) = 0 THEN 0   
-                        ELSE SUM(r_amount) / SUM(r_quantity)   
+                        ELSE TOTAL(r_amount) / SUM(r_quantity)   
                     END AS '入库单位均价',   
                     SUM(r_amount) AS '本期入库金额',  
                     SUM(c_quantity) AS '本期出库数量',   
@@ -209,20 +214,20 @@ Module Mod_Report
             -- 联合查询  
             SELECT   
                 COALESCE(b1.应税货物, b2.应税货物, b3.应税货物) AS '应税货物',  
-                COALESCE(b1.期初库存数量, 0) AS '期初库存数量',  
-                COALESCE(b1.期初库存均价, 0) AS '期初库存均价',  
-                COALESCE(b1.期初库存金额, 0) AS '期初库存金额',  
-                COALESCE(b2.本期入库数量, 0) AS '本期入库数量',  
-                COALESCE(b2.入库单位均价, 0) AS '入库单位均价',  
-                COALESCE(b2.本期入库金额, 0) AS '本期入库金额',  
-                COALESCE(b2.本期出库数量, 0) AS '本期出库数量',  
-                COALESCE(b2.本期出库金额, 0) AS '本期出库金额',  
-                COALESCE(b3.期末库存数量, 0) AS '期末库存数量',  
+                CAST(COALESCE(b1.期初库存数量, 0) AS REAL) AS '期初库存数量',  
+                CAST(COALESCE(b1.期初库存均价, 0) AS REAL) AS '期初库存均价',  
+                CAST(COALESCE(b1.期初库存金额, 0) AS REAL) AS '期初库存金额',  
+                CAST(COALESCE(b2.本期入库数量, 0) AS REAL) AS '本期入库数量',  
+                CAST(COALESCE(b2.入库单位均价, 0) AS REAL) AS '入库单位均价',  
+                CAST(COALESCE(b2.本期入库金额, 0) AS REAL) AS '本期入库金额',  
+                CAST(COALESCE(b2.本期出库数量, 0) AS REAL) AS '本期出库数量',  
+                CAST(COALESCE(b2.本期出库金额, 0) AS REAL) AS '本期出库金额',  
+                CAST(COALESCE(b3.期末库存数量, 0) AS REAL) AS '期末库存数量',  
                 CASE   
-                    WHEN COALESCE(b3.期末库存数量, 0) = 0 THEN 0   
-                    ELSE COALESCE(b3.期末库存金额, 0) / COALESCE(b3.期末库存数量, 1)   
+                    WHEN COALESCE(b3.期末库存数量, 0) = 0 THEN 0.0   
+                    ELSE CAST(COALESCE(b3.期末库存金额, 0) AS REAL) / COALESCE(b3.期末库存数量, 1)   
                 END AS '期末库存均价',  
-                COALESCE(b3.期末库存金额, 0) AS '期末库存金额'  
+                CAST(COALESCE(b3.期末库存金额, 0) AS REAL) AS '期末库存金额'  
             FROM   
                 BaseData1 b1  
             FULL OUTER JOIN   
@@ -320,10 +325,10 @@ Module Mod_Report
         ' One row of purchase sums per TItem_name, followed by a total. The total's GROUP BY
         ' JXCodeName yields one row, or none when nothing matches.
         strsql = "SELECT TItem_name 货物或应税劳务合并名称  
-                 ,sum(Quantity) 入库数量  
-                 ,sum(Amount)  入库金额  
-                 ,sum(TaxAmount)  入库税额  
-                 ,sum(TotalAmount)  入库价税金额       
+                 ,total(Quantity) 入库数量  
+                 ,total(Amount)  入库金额  
+                 ,total(TaxAmount)  入库税额  
+                 ,total(TotalAmount)  入库价税金额       
                  From [Invoices]  
                  Where JXCodeName ='进项发票'  
                  And InvoiceStatus<>'已作废'
@@ -350,17 +355,17 @@ Module Mod_Report
     Public Sub spcghzbrk()
         ' Per-item purchase sums from the R_ columns of da_jxc_daysum. The total follows the same
         ' one-or-none GROUP BY rule.
-        strsql = "SELECT TItem_name 货物或应税劳务合并名称  ,sum(R_Quantity) 入库数量  ,sum(R_Amount)  入库金额  ,sum(R_TaxAmount)  入库税额  ,sum(R_TotalAmount)  入库价税金额       FROM [da_jxc_daysum]  where JXCodeName='进项发票'  and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name like '%' || @quer || '%'  group by TItem_name UNION ALL SELECT '合计' 货物或应税劳务合并名称  ,sum(R_Quantity) 入库数量  ,sum(R_Amount)  入库金额  ,sum(R_TaxAmount)  入库税额  ,sum(R_TotalAmount)  入库价税金额       FROM [da_jxc_daysum]  where JXCodeName='进项发票'  and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name  || TaxClassificationCode || SpecificationModel || Unit  like '%' || @quer || '%'  group by JXCodeName"
+        strsql = "SELECT TItem_name 货物或应税劳务合并名称  ,total(R_Quantity) 入库数量  ,total(R_Amount)  入库金额  ,total(R_TaxAmount)  入库税额  ,total(R_TotalAmount)  入库价税金额       FROM [da_jxc_daysum]  where JXCodeName='进项发票'  and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name like '%' || @quer || '%'  group by TItem_name UNION ALL SELECT '合计' 货物或应税劳务合并名称  ,sum(R_Quantity) 入库数量  ,sum(R_Amount)  入库金额  ,sum(R_TaxAmount)  入库税额  ,sum(R_TotalAmount)  入库价税金额       FROM [da_jxc_daysum]  where JXCodeName='进项发票'  and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name  || TaxClassificationCode || SpecificationModel || Unit  like '%' || @quer || '%'  group by JXCodeName"
         Frm_Show(New Frm_Report, "采购汇总表（商品）", Frm_Main.TabControl, strsql)
     End Sub
     Public Sub dwcghzb()
         ' Purchase sums per SellerName from Invoices, excluding voided invoices. The total follows
         ' the one-or-none GROUP BY rule.
         strsql = "SELECT SellerName 往来单位名称 
-                 ,sum(Quantity) 入库数量  
-                 ,sum(Amount)  入库金额  
-                  ,sum(TaxAmount)  入库税额  
-                 ,sum(TotalAmount)  入库价税金额   
+                 ,total(Quantity) 入库数量  
+                 ,total(Amount)  入库金额  
+                  ,total(TaxAmount)  入库税额  
+                 ,total(TotalAmount)  入库价税金额   
                  From [Invoices]
                  Where JXCodeName ='进项发票' 
                  And InvoiceStatus<>'已作废'
@@ -385,7 +390,7 @@ Module Mod_Report
     End Sub
     Public Sub dwcghzbrk()
         ' Purchase sums per WldwName from the R_ columns of da_jxc_daysum.
-        strsql = "Select WldwName 往来单位名称  ,sum(R_Quantity) 入库数量  ,sum(R_Amount)  入库金额   ,sum(R_TaxAmount)  入库税额  ,sum(R_TotalAmount)  入库价税金额       FROM [da_jxc_daysum]  where JXCodeName='进项发票' and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name like '%' || @quer || '%'  group by WldwName UNION ALL Select '合计' as  往来单位名称  ,sum(R_Quantity) 入库数量  ,sum(R_Amount)  入库金额   ,sum(R_TaxAmount)  入库税额  ,sum(R_TotalAmount)  入库价税金额       FROM [da_jxc_daysum]  where JXCodeName='进项发票' and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name || TaxClassificationCode || SpecificationModel || Unit like '%' || @quer || '%'  group by JXCodeName "
+        strsql = "Select WldwName 往来单位名称  ,total(R_Quantity) 入库数量  ,total(R_Amount)  入库金额   ,total(R_TaxAmount)  入库税额  ,total(R_TotalAmount)  入库价税金额       FROM [da_jxc_daysum]  where JXCodeName='进项发票' and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name like '%' || @quer || '%'  group by WldwName UNION ALL Select '合计' as  往来单位名称  ,sum(R_Quantity) 入库数量  ,sum(R_Amount)  入库金额   ,sum(R_TaxAmount)  入库税额  ,sum(R_TotalAmount)  入库价税金额       FROM [da_jxc_daysum]  where JXCodeName='进项发票' and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name || TaxClassificationCode || SpecificationModel || Unit like '%' || @quer || '%'  group by JXCodeName "
         Frm_Show(New Frm_Report, "采购汇总表（单位）", Frm_Main.TabControl, strsql)
     End Sub
 
@@ -494,10 +499,10 @@ Module Mod_Report
         ' Sales sums per TItem_name from Invoices. The detail and total rows share the same
         ' filter, and the GROUP BY total yields one row or none.
         strsql = "SELECT TItem_name 货物或应税劳务合并名称 
-        ,sum(Quantity) 出库数量
-        ,sum(Amount)  出库金额
-         ,sum(TaxAmount)  出库税额 
-        ,sum(TotalAmount)  出库价税金额      
+        ,total(Quantity) 出库数量
+        ,total(Amount)  出库金额
+         ,total(TaxAmount)  出库税额 
+        ,total(TotalAmount)  出库价税金额      
         FROM [Invoices] 
          where JXCodeName ='销项发票' 
          And InvoiceStatus<>'已作废'
@@ -523,7 +528,7 @@ Module Mod_Report
 
     Public Sub spxshzbrk()
         ' Per-item sales sums from the C_ columns, plus summed K_GrossProfit.
-        strsql = "SELECT TItem_name 货物或应税劳务合并名称  ,sum(C_Quantity) 出库数量  ,sum(C_Amount)  出库金额   ,sum(C_TaxAmount)  出库税额  ,sum(C_TotalAmount)  出库价税金额      ,sum(K_GrossProfit) 不含税销售毛利额  FROM [da_jxc_daysum]  where JXCodeName='销项发票'  and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name like '%' || @quer || '%'  group by TItem_name UNION ALL SELECT '合计' as 货物或应税劳务合并名称  ,sum(C_Quantity) 出库数量  ,sum(C_Amount)  出库金额  ,sum(C_TaxAmount)  出库税额  ,sum(C_TotalAmount)  出库价税金额  ,sum(K_GrossProfit) 不含税销售毛利额  FROM [da_jxc_daysum]  where JXCodeName='销项发票'  and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name  || TaxClassificationCode || SpecificationModel || Unit like '%' ||  @quer || '%'  group by JXCodeName"
+        strsql = "SELECT TItem_name 货物或应税劳务合并名称  ,total(C_Quantity) 出库数量  ,total(C_Amount)  出库金额   ,total(C_TaxAmount)  出库税额  ,total(C_TotalAmount)  出库价税金额      ,total(K_GrossProfit) 不含税销售毛利额  FROM [da_jxc_daysum]  where JXCodeName='销项发票'  and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name like '%' || @quer || '%'  group by TItem_name UNION ALL SELECT '合计' as 货物或应税劳务合并名称  ,sum(C_Quantity) 出库数量  ,sum(C_Amount)  出库金额  ,sum(C_TaxAmount)  出库税额  ,sum(C_TotalAmount)  出库价税金额  ,sum(K_GrossProfit) 不含税销售毛利额  FROM [da_jxc_daysum]  where JXCodeName='销项发票'  and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name  || TaxClassificationCode || SpecificationModel || Unit like '%' ||  @quer || '%'  group by JXCodeName"
         Frm_Show(New Frm_Report, "销售汇总表（商品）", Frm_Main.TabControl, strsql)
     End Sub
 
@@ -531,10 +536,10 @@ Module Mod_Report
         ' Sales sums per BuyerName. The total row is labelled 汇总, not the 合计 used by every other
         ' report here.
         strsql = "SELECT BuyerName 往来单位名称  
-                ,sum(Quantity) 出库数量  
-                ,sum(Amount)  出库金额  
-                 ,sum(TaxAmount)  出库税额  
-                ,sum(TotalAmount)  出库价税金额       
+                ,total(Quantity) 出库数量  
+                ,total(Amount)  出库金额  
+                 ,total(TaxAmount)  出库税额  
+                ,total(TotalAmount)  出库价税金额       
                 From [Invoices]  
                  Where JXCodeName ='销项发票' 
                  And InvoiceStatus<>'已作废'
@@ -561,7 +566,7 @@ Module Mod_Report
     End Sub
     Public Sub dwxshzbrk()
         ' Sales sums per WldwName from the C_ columns, plus summed K_GrossProfit.
-        strsql = "Select WldwName 往来单位名称  ,sum(C_Quantity) 出库数量  ,sum(C_Amount)  出库金额   ,sum(C_TaxAmount)  出库税额  ,sum(C_TotalAmount)  出库价税金额      ,sum(K_GrossProfit) 不含税销售毛利额  FROM [da_jxc_daysum]  where JXCodeName='销项发票' and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name like '%' || @quer || '%'  group by WldwName  UNION ALL Select '合计' as  往来单位名称  ,sum(C_Quantity) 出库数量  ,sum(C_Amount)  出库金额   ,sum(C_TaxAmount)  出库税额  ,sum(C_TotalAmount)  出库价税金额      ,sum(K_GrossProfit) 不含税销售毛利额  FROM [da_jxc_daysum]  where JXCodeName='销项发票' and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name || TaxClassificationCode || SpecificationModel || Unit like '%' || @quer || '%'  group by JXCodeName"
+        strsql = "Select WldwName 往来单位名称  ,total(C_Quantity) 出库数量  ,total(C_Amount)  出库金额   ,total(C_TaxAmount)  出库税额  ,total(C_TotalAmount)  出库价税金额      ,total(K_GrossProfit) 不含税销售毛利额  FROM [da_jxc_daysum]  where JXCodeName='销项发票' and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name like '%' || @quer || '%'  group by WldwName  UNION ALL Select '合计' as  往来单位名称  ,sum(C_Quantity) 出库数量  ,sum(C_Amount)  出库金额   ,sum(C_TaxAmount)  出库税额  ,sum(C_TotalAmount)  出库价税金额      ,sum(K_GrossProfit) 不含税销售毛利额  FROM [da_jxc_daysum]  where JXCodeName='销项发票' and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name || TaxClassificationCode || SpecificationModel || Unit like '%' || @quer || '%'  group by JXCodeName"
         Frm_Show(New Frm_Report, "销售汇总表（单位）", Frm_Main.TabControl, strsql)
     End Sub
 

@@ -58,6 +58,28 @@ Public Class ReportTests
                End Sub)
     End Sub
 
+    Private Shared Function Cell(form As Frm_Report, item As String, column As String) As Decimal
+        Return Math.Round(Convert.ToDecimal(Rows(form).Single(Function(r) item.Equals(r.Cells(0).Value)).Cells(column).Value), 2)
+    End Function
+
+    ''' <summary>Whole sums in the first row must not round later rows, nor whole sums divide as integers.</summary>
+    <Fact>
+    Public Sub Reports_keep_decimals_after_a_whole_first_row()
+        Ui.Run(Sub()
+                   LoginNewBook()
+                   Import(Purchase, Line(Purchase, "FP-W1", "2024-01-10", "供应商甲", "商品A", 10, 10),
+                          Line(Purchase, "FP-W2", "2024-01-11", "供应商甲", "商品A", 5, 12),
+                          Line(Purchase, "FP-W3", "2024-01-12", "供应商乙", "商品B", 3, 1.5D))
+                   Import(Sale, Line(Sale, "FP-W4", "2024-01-20", "客户丙", "商品A", 5, 16))
+                   Post(#3/31/2024#)
+                   Assert.Equal(164.5D, Total(Show(AddressOf Mod_Report.spcghzb), "入库金额"))
+                   Dim unposted = Show(AddressOf Mod_Report.qjjqkcwrk)
+                   Assert.Equal({10.67D, 53.33D, 26.67D, 106.67D}, {"入库均价", "出库成本", "出库毛利", "库存金额"}.Select(Function(c) Cell(unposted, "商品A", c)))
+                   Dim weighted = Show(AddressOf Mod_Report.qjjqkc)
+                   Assert.Equal({10.67D, 10.67D}, {"入库单位均价", "期末库存均价"}.Select(Function(c) Cell(weighted, "商品A", c)))
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub Period_and_search_narrow_a_report()
         Ui.Run(Sub()
