@@ -16,10 +16,13 @@ Public Class Frm_faPiao
     ''' </summary>
     Private writing As Boolean = False
     ''' <summary>
-    ''' Removes the current tab and selects P_TabSelindex, clamped to the last remaining tab. Any
-    ''' error while closing is ignored.
+    ''' Closes the form first, as every page does: under Mono, removing a tab that still holds the
+    ''' focus (the grid's edit box) enters the TabControl with its old index, which breaks its tabs.
+    ''' Then removes the current tab and selects P_TabSelindex, clamped to the last remaining tab.
+    ''' Any error while closing is ignored.
     ''' </summary>
     Private Sub Btn_Close_Click(sender As Object, e As EventArgs) Handles Btn_Close.Click
+        Me.Close()
         Try
             Frm_Main.TabControl.TabPages.Remove(Frm_Main.TabControl.SelectedTab)
             If Frm_Main.TabControl.TabCount <= P_TabSelindex Then
@@ -184,6 +187,14 @@ Public Class Frm_faPiao
             edit()
         End If
 
+    End Sub
+    ''' <summary>
+    ''' Under Mono the grid (EditOnEnter) starts editing cell (0,0) while query() still adds rows,
+    ''' before edit() locks the columns, and shows the first name as a blank edit box: no edit starts
+    ''' while the form itself writes.
+    ''' </summary>
+    Private Sub DbGrid_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs) Handles DbGrid.CellBeginEdit
+        e.Cancel = writing
     End Sub
     Private Sub dataGridView_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles DbGrid.CellEndEdit
         ' The last row is always the totals row, so an edit that ends on it is never written back
@@ -502,6 +513,8 @@ Public Class Frm_faPiao
                             ) "
                     ' CDbl of an amount or tax that is not numeric throws here, after the earlier
                     ' rows have already been inserted.
+                    ' A spec never typed is stored as an empty text, as the import stores it: the
+                    ' invoice search joins it with ||, and NULL would hide the line.
                     Dim Samount As Double = CDbl(DbGrid.Rows(i).Cells(5).Value)
                     Dim Stax As Double = CDbl(DbGrid.Rows(i).Cells(7).Value)
                     itmsp = New SQLite.SQLiteParameter() {
@@ -516,7 +529,7 @@ Public Class Frm_faPiao
                     New SQLite.SQLiteParameter("@TaxClassificationCode", ""),
                     New SQLite.SQLiteParameter("@SpecificBusinessType", ""),
                     New SQLite.SQLiteParameter("@GoodsOrTaxableService", DbGrid.Rows(i).Cells(0).Value),
-                    New SQLite.SQLiteParameter("@SpecificationModel", DbGrid.Rows(i).Cells(1).Value),
+                    New SQLite.SQLiteParameter("@SpecificationModel", If(DbGrid.Rows(i).Cells(1).Value, "")),
                     New SQLite.SQLiteParameter("@Unit", DbGrid.Rows(i).Cells(2).Value),
                     New SQLite.SQLiteParameter("@Quantity", DbGrid.Rows(i).Cells(3).Value),
                     New SQLite.SQLiteParameter("@UnitPrice", DbGrid.Rows(i).Cells(4).Value),
@@ -563,7 +576,7 @@ Public Class Frm_faPiao
                     New SQLite.SQLiteParameter("@TaxClassificationCode", ""),
                     New SQLite.SQLiteParameter("@SpecificBusinessType", ""),
                     New SQLite.SQLiteParameter("@GoodsOrTaxableService", DbGrid.Rows(i).Cells(0).Value),
-                    New SQLite.SQLiteParameter("@SpecificationModel", DbGrid.Rows(i).Cells(1).Value),
+                    New SQLite.SQLiteParameter("@SpecificationModel", If(DbGrid.Rows(i).Cells(1).Value, "")),
                     New SQLite.SQLiteParameter("@Unit", DbGrid.Rows(i).Cells(2).Value),
                     New SQLite.SQLiteParameter("@Quantity", DbGrid.Rows(i).Cells(3).Value),
                     New SQLite.SQLiteParameter("@UnitPrice", DbGrid.Rows(i).Cells(4).Value),

@@ -75,6 +75,28 @@ Public Class BillTests
                End Sub)
     End Sub
 
+    ''' <summary>A spec left blank is listed by invoice management, and the bill reopens as stored.</summary>
+    <Fact>
+    Public Sub A_bill_with_a_blank_spec_is_listed_and_reopens_with_every_name()
+        Ui.Run(Sub()
+                   Dim main = LoginNewBook()
+                   Dim bill = NewBill(main, main.Button1, "LKLb_Cgfkgl")
+                   bill.Tbox_gfmc.Text = "本公司" : bill.Tbox_gfsbh.Text = "TAX-本公司"
+                   bill.Tbox_xfmc.Text = "供应商甲" : bill.Tbox_xfsbh.Text = "TAX-供应商甲"
+                   Type(bill, 0, "Pipe Clamp", "个", "2", "100", "13")
+                   bill.Btn_Save.PerformClick()
+
+                   Dim list = CType(OpenLink(main, OpenPage(Of Frm_M_JX)(main, main.Button1).LinkLabel45), Frm_FPMX)
+                   list.Btn_ref.PerformClick()
+                   Assert.Equal({"Pipe Clamp"}, list.DbGrid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("货物或应税劳务名称").Value))
+                   DoubleClickCell(list.DbGrid, 0)
+                   Dim shown = CType(main.TabControl.SelectedTab.Controls(0), Frm_faPiao)
+                   Pump()
+                   Assert.False(shown.DbGrid.IsCurrentCellInEditMode, "an edit box covers a line")
+                   Assert.Equal({"Pipe Clamp", "合计"}, shown.DbGrid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).FormattedValue))
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub New_sales_bill_from_the_sales_page_is_saved_as_a_sale()
         Ui.Run(Sub()
@@ -104,6 +126,16 @@ Public Class BillTests
                    Edit(bill.DbGrid, 0, 3, "4")
                    Assert.Equal("箱 4 27.5", Scalar("select Unit || ' ' || Quantity || ' ' || UnitPrice from Invoices where InvoiceNumber = '00012345'"))
                    Assert.Equal("4", bill.DbGrid.Rows(1).Cells(3).Value.ToString())
+
+                   ' Leaves the cell for the next (which starts editing) and closes the tab: the tab strip stays whole.
+                   bill.DbGrid.CurrentCell = bill.DbGrid.Rows(0).Cells(4)
+                   bill.Btn_Close.PerformClick()
+                   For i = main.TabControl.TabCount - 1 To 0 Step -1
+                       main.TabControl.SelectTab(i)
+                   Next
+                   Using picture As New Bitmap(main.TabControl.Width, main.TabControl.Height)
+                       main.TabControl.DrawToBitmap(picture, New Rectangle(Point.Empty, picture.Size))
+                   End Using
 
                    Dim posted = Open(main, "FP-P1")
                    Assert.True({2, 3, 4}.All(Function(c) posted.DbGrid.Columns(c).ReadOnly))
