@@ -41,6 +41,9 @@ Public Class Frm_Account
     Private Sub Btn_Drfp_Click(sender As Object, e As EventArgs) Handles Btn_Drfp.Click
         Dim child As New Frm_Config
         child.ShowDialog()
+        ' Disposed here: under Mono a closed dialog left to the finalizer lays out its owner, and
+        ' the process dies when that owner is a closed dialog too.
+        child.Dispose()
         ' Reloading also points DbHelper back at the account list database.
         Call Frm_Account_Load(Nothing, Nothing)
     End Sub
@@ -145,5 +148,6 @@ Public Class Frm_Account
     Private Sub Btn_del_Click(sender As Object, e As EventArgs) Handles Btn_lic.Click
         Dim child As New Frm_license
         child.ShowDialog()
+        child.Dispose()
     End Sub
 End Class

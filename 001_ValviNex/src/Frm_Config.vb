@@ -16,6 +16,18 @@ Public Class Frm_Config
             MessageBox.Show("编码或名称不能为空！", "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
+        ' The set's file is the trimmed name, with no extension, under the data folder.
+        ' CreatACCount builds the same path, so the two must stay identical.
+        Dim dbfilepath As String = Application.StartupPath + "\data\" + Tbox_accname.Text.Trim
+        '根据name检查是否存在 
+        ' 检查文件是否存在
+        If IO.File.Exists(dbfilepath) Then
+            ' Checked before the entry is written, so a taken name adds nothing to the list.
+            MessageBox.Show("该账套已存在，请重新修改账套名称！", "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+
+            Exit Sub
+
+        End If
         DbHelper.conOpen()
 
         Dim strSQL As String
@@ -26,9 +38,6 @@ Public Class Frm_Config
         Dim TxtUser1 As String = Trim(TxtUser.Text)
         Dim TxtPw1 As String = (TxtPw.Text)
         Dim ConntionStr As String = Trim(TxtServerIP1) & ";" & Trim(TxtServerData1) & ";" & Trim(TxtUser1) & ";" & TxtPw1
-        ' The set's file is the trimmed name, with no extension, under the data folder.
-        ' CreatACCount builds the same path, so the two must stay identical.
-        Dim dbfilepath As String = Application.StartupPath + "\data\" + Tbox_accname.Text.Trim
         Try
 
             ' New sets are always stored with State 1, and the file path goes into Conntion.
@@ -62,15 +71,6 @@ Public Class Frm_Config
     ''' </summary>
     Private Sub CreatACCount()
         Dim dbfilepath As String = Application.StartupPath + "\data\" + Tbox_accname.Text.Trim
-        '根据name检查是否存在 
-        ' 检查文件是否存在
-        If IO.File.Exists(dbfilepath) Then
-            ' If the file already exists, no table is created and no connection to it is opened.
-            MessageBox.Show("该账套已存在，请重新修改账套名称！", "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-
-            Exit Sub
-
-        End If
         DbHelper.SetConnection("System.Data.SQLite", "Data Source=" & dbfilepath)
         ' Opening a missing file makes SQLite create it, so the tables below go into a fresh file.
         DbHelper.conOpen()

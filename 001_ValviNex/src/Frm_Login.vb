@@ -211,6 +211,9 @@ Public Class Frm_Login
     Private Sub LB_Account_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LB_Account.LinkClicked
         Dim frmaccount As New Frm_Account
         frmaccount.ShowDialog()
+        ' Disposed here, as in Frm_Account: under Mono a closed dialog left to the finalizer lays
+        ' out its owner and can end the process.
+        frmaccount.Dispose()
         Frm_Login_Load(Nothing, Nothing)
     End Sub
 

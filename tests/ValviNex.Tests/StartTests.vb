@@ -58,14 +58,26 @@ Public Class StartTests
                    ShowLogin()
                    Dim copy = Path.Combine(Path.GetTempPath(), "账套C")
                    Dim listed As New List(Of String)
+                   Dim dialogs As New List(Of Form)
                    Ui.When(Of Frm_Account)(
                        Sub(acc)
+                           dialogs.Add(acc)
                            Ui.When(Of Frm_Config)(
                                Sub(cfg)
+                                   dialogs.Add(cfg)
                                    cfg.Tbox_accname.Text = " "
                                    cfg.Btn_save.PerformClick()
                                    cfg.Tbox_accname.Text = "账套B"
                                    cfg.Btn_save.PerformClick()
+                               End Sub)
+                           acc.Btn_Drfp.PerformClick()
+                           ' A taken name: the book stays, and no second entry points at it.
+                           Ui.When(Of Frm_Config)(
+                               Sub(cfg)
+                                   dialogs.Add(cfg)
+                                   cfg.Tbox_accname.Text = "账套B"
+                                   cfg.Btn_save.PerformClick()
+                                   cfg.Close()
                                End Sub)
                            acc.Btn_Drfp.PerformClick()
                            Dim book = Path.Combine(Folder, "data", "账套B")
@@ -84,6 +96,7 @@ Public Class StartTests
 
                    Assert.Contains("编码或名称不能为空！", Messages)
                    Assert.Contains("已有该账套名称存在，账套名称不能有重复.", Messages)
+                   Assert.Contains("该账套已存在，请重新修改账套名称！", Messages)
                    Assert.Equal({"0001|账套B|" & Application.StartupPath & "\data\账套B", "0002|账套C|" & copy}, listed)
                    Assert.Equal({"账套B"}, LoginForm().Cmb_Acc.Items.Cast(Of String))
 
@@ -93,6 +106,13 @@ Public Class StartTests
                        Assert.Equal("Invoices,Operators,ar_item_info,ar_supcustvip,da_jxc_daysum", tables)
                        Assert.Equal("admin|", New SQLiteCommand("select OperatorName || '|' || Password from Operators", con).ExecuteScalar())
                    End Using
+
+                   ' Closed dialogs left to the finalizer would lay out their closed owners and end the process.
+                   Assert.All(dialogs, Sub(d) Assert.True(d.IsDisposed, d.Name & " is left to the finalizer"))
+                   GC.Collect()
+                   GC.WaitForPendingFinalizers()
+                   Discard(LoginForm())
+                   Assert.True(Login("账套B").Visible)
                End Sub)
     End Sub
 
@@ -103,11 +123,13 @@ Public Class StartTests
                    ShowLogin()
                    Dim machineCode = ""
                    Dim offered = False
+                   Dim license As Frm_license = Nothing
                    Ui.When(Of Frm_Account)(
                        Sub(acc)
                            offered = acc.Btn_lic.Available
                            Ui.When(Of Frm_license)(
                                Sub(lic)
+                                   license = lic
                                    machineCode = lic.Tbox_Jqkey.Text
                                    lic.Btn_save.PerformClick()
                                    lic.Tbox_LiKey.Text = "ABCD-1234"
@@ -126,6 +148,7 @@ Public Class StartTests
                        Assert.Equal("ABCD-1234", New SQLiteCommand("select group_concat(RegistrationManager) from Regist", con).ExecuteScalar())
                    End Using
                    Assert.Equal(2, Messages.Where(Function(m) m.StartsWith("该软件还没有注册")).Count())
+                   Assert.True(license.IsDisposed)
                End Sub)
     End Sub
 
