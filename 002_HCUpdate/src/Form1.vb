@@ -95,7 +95,8 @@ Public Class Form1
                     DownFile(i) = New DownFile
                     DownFile(i).Url = Url + UpDateXml.SelectNodes("/Xml/Files/Itme")(i).Attributes("Name").Value
                     DownFile(i).File = UpDateXml.SelectNodes("/Xml/Files/Itme")(i).Attributes("Name").Value
-                    Threads(i) = New System.Threading.Thread(AddressOf DownFile(i).Down)
+                    ' Background threads: closing the window during a download ends the process.
+                    Threads(i) = New System.Threading.Thread(AddressOf DownFile(i).Down) With {.IsBackground = True}
                     Threads(i).Start()
                 Next
                 Me.Button_Update.Text = "请等待..."
@@ -129,7 +130,9 @@ Public Class Form1
 
                 Else
                     Dim iret As Long
-                    iret = Shell("""" & Application.StartupPath & "/7z.exe"" x -y -aoa  " & """" & Replace(DownFile(0).File, """", "") & """", AppWinStyle.Hide)
+                    ' Waits until 7z.exe has unpacked the archive, however long that takes, before
+                    ' the update is reported complete and the main program may start.
+                    iret = Shell("""" & Application.StartupPath & "/7z.exe"" x -y -aoa  " & """" & Replace(DownFile(0).File, """", "") & """", AppWinStyle.Hide, True)
                     Threading.Thread.Sleep(1000)
                     Application.DoEvents()
                     Me.Label1.Text = "下载完成"

@@ -68,6 +68,23 @@ Public Class UpdaterTests
     End Sub
 
     <Fact>
+    Public Sub Updater_starts_ValviNex_only_once_the_archive_is_unpacked()
+        Dim dir = Install("HCUpdate.exe")
+        Try
+            ' A 7z.exe that takes seconds: ValviNex, started too early, finds no HCupFile.xml and
+            ' asks for the update once more.
+            Dim sevenZip = Path.Combine(dir, "7z.exe")
+            File.WriteAllText(sevenZip, "#!/bin/sh" & vbLf & "sleep 3" & vbLf & "exec 7z ""$@""" & vbLf)
+            Run("chmod", "+x", sevenZip)
+            Process.Start(New ProcessStartInfo("mono", Path.Combine(dir, "HCUpdate.exe")) With {.WorkingDirectory = dir, .UseShellExecute = False})
+            Assert.Equal(1, AnswerUntil(Function() File.Exists(Path.Combine(dir, "LORDETECMaccount")), "ValviNex started by the updater"))
+        Finally
+            Run("pkill", "-f", dir)
+            Directory.Delete(dir, True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Login_hands_a_new_version_to_the_updater_and_asks_no_more_afterwards()
         Dim dir = Install()
         Try
