@@ -35,8 +35,9 @@ Public Class Class_put_supcust
                         abb_name = DbGrid.Rows(i).Cells(6).Value
                         cust_code = DbGrid.Rows(i).Cells(7).Value
                 End Select
+                ' The name is looked up and stored trimmed, and an empty cell counts as "".
                 Dim sps As SQLiteParameter() = {
-                    New SQLiteParameter("@sup_name", cust_code.Trim)
+                    New SQLiteParameter("@sup_name", If(cust_code, "").Trim)
                 }
                 ' Duplicates are detected by name alone, so the same name under another tax ID is
                 ' skipped.
@@ -49,7 +50,7 @@ Public Class Class_put_supcust
                     Dim sql As String = "INSERT INTO ar_supcustvip (sub_no,sup_name,cust_code) VALUES (@sub_no,@sup_name,@cust_code)"
                     Dim ips As SQLiteParameter() = {
                         New SQLiteParameter("@sub_no", If(abb_name, "")),
-                        New SQLiteParameter("@sup_name", cust_code),
+                        New SQLiteParameter("@sup_name", If(cust_code, "").Trim),
                         New SQLiteParameter("@cust_code", If(SupCust, ""))
                     }
                     DbHelper.BeginTran()

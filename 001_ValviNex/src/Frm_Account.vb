@@ -79,6 +79,7 @@ Public Class Frm_Account
             ' The row number is centred in the row header, counting from 1.
             Dim headerBounds As New Rectangle(e.RowBounds.Left, e.RowBounds.Top, dgv.RowHeadersWidth, e.RowBounds.Height)
             e.Graphics.DrawString(rowStr, dgv.Font, SystemBrushes.ControlText, headerBounds, centerFormat)
+            centerFormat.Dispose()
         End If
     End Sub
 
@@ -108,6 +109,7 @@ Public Class Frm_Account
             If iterd.HasRows = True Then
                 MessageBox.Show("已有该账套名称存在，账套名称不能有重复.", "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 iterd.Close()
+                DbHelper.conClose()
                 Exit Sub
             End If
 
@@ -141,6 +143,7 @@ Public Class Frm_Account
             DbHelper.conClose()
             Call Frm_Account_Load(Nothing, Nothing)
         Catch ex As Exception
+            DbHelper.conClose()
             MsgBox(ex.Message)
         End Try
     End Sub

@@ -117,6 +117,7 @@ Public Class Frm_HPPP
     }
             Dim headerBounds As New Rectangle(e.RowBounds.Left, e.RowBounds.Top, dataGridView.RowHeadersWidth, e.RowBounds.Height)
             e.Graphics.DrawString(rowIdx, dataGridView.Font, SystemBrushes.ControlText, headerBounds, centerFormat)
+            centerFormat.Dispose()
         End If
     End Sub
 End Class

@@ -77,7 +77,9 @@ Public Class Frm_Login
                 VerV1 = d.SelectNodes("/Xml/HCVer").Item(0).InnerText
             End If
 
-            If UPVer < NUPVer Or VerV = "0" Then
+            ' Versions compare as numbers (9 before 10), not as text; ".0" lets a one-part
+            ' version such as the default "0" parse.
+            If New Version(UPVer & ".0") < New Version(NUPVer & ".0") Or VerV = "0" Then
                 Dim frmDownload As New Frm_Update_pBar
                 frmDownload.Url = "http://updates.example/down/LORDETECManege/"
                 frmDownload.DownPath = Application.StartupPath & "\"
@@ -86,7 +88,7 @@ Public Class Frm_Login
                 frmDownload.ShowDialog()
             End If
             Dim MsgResult As Integer
-            If VerV < VerV1 Then
+            If New Version(VerV & ".0") < New Version(VerV1 & ".0") Then
                 MsgResult = MessageBox.Show("发现新版本，是否现在升级？", "提示", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                 If MsgResult = vbYes Then
                     Process.Start(Application.StartupPath & "/HCUpdate.exe")
@@ -159,8 +161,9 @@ Public Class Frm_Login
             Dim pars() As SQLiteParameter = {New SQLiteParameter("@name", Cmb_Acc.Text.Trim())}
 
             iterd = GetReader(Sqlstring, pars.ToArray())
-            iterd.Read()
-            Dim fileName As String = iterd(0).ToString
+            ' A typed name with no entry leaves the file name empty: the missing-book message.
+            Dim fileName As String = ""
+            If iterd.Read() Then fileName = iterd(0).ToString
             iterd.Close()
             conClose()
             If Not System.IO.File.Exists(fileName) Then
@@ -178,17 +181,20 @@ Public Class Frm_Login
             If rd.HasRows = False Then
                 MessageBox.Show("登录用户名错误！", "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 rd.Close()
+                conClose()
                 Exit Sub
             End If
 
             If rd(0).ToString.Trim() <> Tbox_UserName.Text.Trim() Then
                 MessageBox.Show("登录用户名输入错误！", "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 rd.Close()
+                conClose()
                 Exit Sub
             Else
                 If rd(1).ToString.Trim() <> Encrypt(Tbox_Password.Text.Trim()) Then
                     MessageBox.Show("密码输入错误！", "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     rd.Close()
+                    conClose()
                     Exit Sub
                 Else
                     rd.Close()

@@ -28,8 +28,8 @@ Public Class Frm_M_JX
     End Sub
 
     ''' <summary>
-    ''' If any query throws, the exception is swallowed and the remaining labels keep their designer
-    ''' text "(0)".
+    ''' If any query throws, the error is shown and the remaining labels keep their designer text
+    ''' "(0)".
     ''' </summary>
     Sub lbxx()
         Try
@@ -47,7 +47,8 @@ Public Class Frm_M_JX
             UpdateLabel(LBXX_jxfprksd, "入库的数电进项发票数量：(" & zs & ")张")
             conClose()
         Catch ex As Exception
-
+            conClose()
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -68,9 +69,9 @@ Public Class Frm_M_JX
         Try
             Dim fp_ptcode As String = ""
 
-            ' Month and day are not zero-padded, so month 3 day 5 adds "35" and the code's length
-            ' varies.
-            Dim fp_sddcode As String = "J" & Now.Year.ToString & Now.Month.ToString & Now.Day.ToString & "000001"
+            ' Month and day are zero-padded, so month 3 day 5 adds "0305" and no two dates give the
+            ' same code.
+            Dim fp_sddcode As String = "J" & Now.Year.ToString & Now.Month.ToString("00") & Now.Day.ToString("00") & "000001"
             Dim newtb As New TabPage
             newtb.Text = " 发票"
             Dim yyxgch As New Frm_faPiao

@@ -25,7 +25,7 @@ Public Class Frm_M_KC
     End Sub
 
     Sub lbxx()
-        ' Any failure is swallowed, leaving the designer's default text on the labels.
+        ' A failure closes the shared connection and is shown; the labels keep their text.
         Try
             '库存数量：(0)         LBXX_kcsl
             '库存金额（不含税）：(0)    LBXX_kcje
@@ -54,7 +54,8 @@ Public Class Frm_M_KC
             xtcsh.rd.Close()
             DbHelper.conClose()
         Catch ex As Exception
-
+            DbHelper.conClose()
+            MsgBox(ex.Message)
         End Try
     End Sub
 

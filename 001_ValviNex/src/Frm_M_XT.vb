@@ -31,6 +31,8 @@ Public Class Frm_M_XT
             UpdateLabel(LBXX_Spsl, "应税货物及商品数量：(" & khsl & ")")
             Call conClose()
         Catch ex As Exception
+            Call conClose()
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub UpdateLabel(label As Label, text As String)

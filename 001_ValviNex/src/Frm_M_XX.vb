@@ -43,7 +43,8 @@ Public Class Frm_M_XX
             UpdateLabel(LBXX_xxfprkdp, "入库的数电销项发票数量：(" & dp & ")张")
             DbHelper.conClose()
         Catch ex As Exception
-
+            DbHelper.conClose()
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -63,8 +64,8 @@ Public Class Frm_M_XX
 
     Private Sub LinkLabel2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
         Dim ptcode = ""
-        ' Month and day are not zero-padded, so the length of this code varies with the date.
-        Dim sdcode = "X" & Now.Year.ToString & Now.Month.ToString & Now.Day.ToString & "000001"
+        ' Month and day are zero-padded, so no two dates give the same code.
+        Dim sdcode = "X" & Now.Year.ToString & Now.Month.ToString("00") & Now.Day.ToString("00") & "000001"
         Dim fptabpage As New TabPage
         fptabpage.Text = " 发票"
         Dim FPpage As New Frm_faPiao

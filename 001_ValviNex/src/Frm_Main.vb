@@ -4,7 +4,9 @@ Public Class Frm_Main
         ' A form must stop being top-level before it can be added as a child control.
         Frm.TopLevel = False
         Frm.Dock = DockStyle.Fill
-        ' Only one screen is hosted in TabPage1 at a time; the previous one is removed.
+        ' Only one screen is hosted in TabPage1 at a time; the previous one is disposed, which
+        ' also removes it.
+        If TabPage1.Controls.Count > 0 Then TabPage1.Controls(0).Dispose()
         TabPage1.Controls.Clear()
         TabPage1.Controls.Add(Frm)
         Frm.Show()
@@ -22,6 +24,7 @@ Public Class Frm_Main
         Dim Frm As New Frm_M_XX
         Frm.TopLevel = False
         Frm.Dock = DockStyle.Fill
+        If TabPage1.Controls.Count > 0 Then TabPage1.Controls(0).Dispose()
         TabPage1.Controls.Clear()
         TabPage1.Controls.Add(Frm)
         Frm.Show()
@@ -38,6 +41,7 @@ Public Class Frm_Main
         Dim Frm As New Frm_M_KC
         Frm.TopLevel = False
         Frm.Dock = DockStyle.Fill
+        If TabPage1.Controls.Count > 0 Then TabPage1.Controls(0).Dispose()
         TabPage1.Controls.Clear()
         TabPage1.Controls.Add(Frm)
         Frm.Show()
@@ -54,6 +58,7 @@ Public Class Frm_Main
         Dim Frm As New Frm_M_CW
         Frm.TopLevel = False
         Frm.Dock = DockStyle.Fill
+        If TabPage1.Controls.Count > 0 Then TabPage1.Controls(0).Dispose()
         TabPage1.Controls.Clear()
         TabPage1.Controls.Add(Frm)
         Frm.Show()
@@ -70,6 +75,7 @@ Public Class Frm_Main
         Dim Frm As New Frm_M_XT
         Frm.TopLevel = False
         Frm.Dock = DockStyle.Fill
+        If TabPage1.Controls.Count > 0 Then TabPage1.Controls(0).Dispose()
         TabPage1.Controls.Clear()
         TabPage1.Controls.Add(Frm)
         Frm.Show()
@@ -122,7 +128,8 @@ Public Class Frm_Main
     End Sub
 
     Private Sub LB_accuser_MouseMove(sender As Object, e As MouseEventArgs) Handles LB_accuser.MouseMove
-        LB_accuser.Font = New Font(Me.Font, FontStyle.Bold)
+        ' Made once per hover, not on every move: fonts hold native handles.
+        If Not LB_accuser.Font.Bold Then LB_accuser.Font = New Font(Me.Font, FontStyle.Bold)
     End Sub
 
     Private Sub Lb_User_MouseLeave(sender As Object, e As EventArgs) Handles Lb_User.MouseLeave
@@ -130,7 +137,8 @@ Public Class Frm_Main
     End Sub
 
     Private Sub Lb_User_MouseMove(sender As Object, e As MouseEventArgs) Handles Lb_User.MouseMove
-        Lb_User.Font = New Font(Me.Font, FontStyle.Bold)
+        ' Made once per hover, not on every move: fonts hold native handles.
+        If Not Lb_User.Font.Bold Then Lb_User.Font = New Font(Me.Font, FontStyle.Bold)
     End Sub
 
     Private Sub TabControl1_Click(sender As Object, e As EventArgs) Handles TabControl.Click

@@ -52,7 +52,8 @@ Public Class Frm_Msage
 
     Private Sub bgWorker_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgWorker.RunWorkerCompleted
         ' This also runs after an early Exit Sub or an exception in DoWork, so the form always
-        ' closes.
+        ' closes; an exception is shown first.
+        If e.Error IsNot Nothing Then MsgBox(e.Error.Message)
         Me.Close()
     End Sub
 End Class

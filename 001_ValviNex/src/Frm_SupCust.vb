@@ -44,6 +44,7 @@ Public Class Frm_SupCust
             End With
             conClose()
         Catch ex As Exception
+            conClose()
             MsgBox(ex.Message)
         End Try
 
@@ -74,6 +75,7 @@ Public Class Frm_SupCust
             sf.LineAlignment = StringAlignment.Center
             Dim rect = New Rectangle(e.RowBounds.Left, e.RowBounds.Top, dgv_Current.RowHeadersWidth, e.RowBounds.Height)
             e.Graphics.DrawString(ss, dgv_Current.Font, SystemBrushes.ControlText, rect, sf)
+            sf.Dispose()
         End If
     End Sub
 

@@ -45,6 +45,8 @@ Public Class Frm_TItem
             rd.Close()
             DbHelper.conClose()
         Catch ex As Exception
+            DbHelper.conClose()
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -72,6 +74,7 @@ Public Class Frm_TItem
             If rd.HasRows Then
                 MessageBox.Show("该商品已经入库，不能再归类到其他商品去！", "提示", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 rd.Close()
+                DbHelper.conClose()
                 Exit Sub
             End If
             rd.Close()
@@ -166,6 +169,9 @@ Public Class Frm_TItem
 
 
     Private Sub ListBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListBox1.SelectedIndexChanged
+        ' Setting the text below refills the list, which raises this event again with nothing
+        ' selected: that call has nothing to show.
+        If ListBox1.SelectedItem Is Nothing Then Exit Sub
         Try
             DbHelper.conOpen()
             Dim ssSql As String = "  select case when JXCodeName='进项发票' then  SellerName else BuyerName end as '往来单位', TItem_name '应税货物名称',quantity '数量',unitprice '单价',InvoiceDate '日期',JXCodeName '发票类型' from Invoices where TItem_name=@ITname"
@@ -184,6 +190,7 @@ Public Class Frm_TItem
             ListBox1.Width = Pan_List.Width
             DbHelper.conClose()
         Catch ex As Exception
+            DbHelper.conClose()
             MsgBox(ex.Message)
         End Try
     End Sub

@@ -36,9 +36,10 @@ Public Class Frm_Wait
     Private dotCount As Integer = 0
 
     ''' <summary>
-    ''' Raised also when DoWork threw, so the window closes either way.
+    ''' Raised also when DoWork threw, so the window closes either way, after showing the error.
     ''' </summary>
     Private Sub bgWorker_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles bgWorker.RunWorkerCompleted
+        If e.Error IsNot Nothing Then MsgBox(e.Error.Message)
         Me.Invoke(New Action(Sub()
                                  Me.Close()
                              End Sub))

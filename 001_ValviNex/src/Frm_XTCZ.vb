@@ -54,7 +54,9 @@ Public Class Frm_XTCZ
             End If
 
         Catch ex As Exception
+            DbHelper.RollTran()
             DbHelper.conClose()
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -294,6 +294,7 @@ Public Class Frm_faPiao
         }
             Dim headerBounds As New Rectangle(e.RowBounds.Left, e.RowBounds.Top, dataGridView.RowHeadersWidth, e.RowBounds.Height)
             e.Graphics.DrawString(rowIdx, dataGridView.Font, SystemBrushes.ControlText, headerBounds, centerFormat)
+            centerFormat.Dispose()
         End If
     End Sub
     ''' <summary>
@@ -496,113 +497,122 @@ Public Class Frm_faPiao
                 Next
             End If
         Next
-        For i As Integer = 0 To DbGrid.Rows.Count - 2
-            Select Case Cmb_jxfplx.Text
-                Case "进项发票"
-                    zhisql = "INSERT INTO Invoices ( InvoiceCode, InvoiceNumber,DigitalInvoiceNumber,SellerTaxID, SellerName,BuyerTaxID, BuyerName,InvoiceDate,
-                            TaxClassificationCode,SpecificBusinessType, GoodsOrTaxableService,SpecificationModel,
-                            Unit, Quantity, UnitPrice, Amount,TaxRate,TaxAmount,TotalAmount,
-                             InvoiceSource,InvoiceType,InvoiceStatus,IsPositiveInvoice, InvoiceRiskLevel,Issuer,
-                            Remark,TItem_name,JXCodeName,JXCrkType
-                            )
-                             VALUES (@InvoiceCode,@InvoiceNumber,@DigitalInvoiceNumber,@SellerTaxID,@SellerName,@BuyerTaxID,@BuyerName,@InvoiceDate,
-                            @TaxClassificationCode,@SpecificBusinessType,@GoodsOrTaxableService,@SpecificationModel,
-                            @Unit,@Quantity,@UnitPrice,@Amount,@TaxRate,@TaxAmount,@TotalAmount,
-                            @InvoiceSource,@InvoiceType,@InvoiceStatus,@IsPositiveInvoice,@InvoiceRiskLevel,@Issuer,
-                            @Remark,@TItem_name,@JXCodeName,@JXCrkType
-                            ) "
-                    ' CDbl of an amount or tax that is not numeric throws here, after the earlier
-                    ' rows have already been inserted.
-                    ' A spec never typed is stored as an empty text, as the import stores it: the
-                    ' invoice search joins it with ||, and NULL would hide the line.
-                    Dim Samount As Double = CDbl(DbGrid.Rows(i).Cells(5).Value)
-                    Dim Stax As Double = CDbl(DbGrid.Rows(i).Cells(7).Value)
-                    itmsp = New SQLite.SQLiteParameter() {
-                    New SQLite.SQLiteParameter("@InvoiceCode", Tbox_fpdm.Text.Trim),
-                    New SQLite.SQLiteParameter("@InvoiceNumber", Tbox_ptfphm.Text.Trim),
-                    New SQLite.SQLiteParameter("@DigitalInvoiceNumber", Tbox_fphm.Text.Trim),
-                    New SQLite.SQLiteParameter("@SellerTaxID", Tbox_xfsbh.Text.Trim),
-                    New SQLite.SQLiteParameter("@SellerName", Tbox_xfmc.Text.Trim),
-                    New SQLite.SQLiteParameter("@BuyerTaxID", Tbox_gfsbh.Text.Trim),
-                    New SQLite.SQLiteParameter("@BuyerName", Tbox_gfmc.Text.Trim),
-                    New SQLite.SQLiteParameter("@InvoiceDate", Tbox_kprq.Text.Trim),
-                    New SQLite.SQLiteParameter("@TaxClassificationCode", ""),
-                    New SQLite.SQLiteParameter("@SpecificBusinessType", ""),
-                    New SQLite.SQLiteParameter("@GoodsOrTaxableService", DbGrid.Rows(i).Cells(0).Value),
-                    New SQLite.SQLiteParameter("@SpecificationModel", If(DbGrid.Rows(i).Cells(1).Value, "")),
-                    New SQLite.SQLiteParameter("@Unit", DbGrid.Rows(i).Cells(2).Value),
-                    New SQLite.SQLiteParameter("@Quantity", DbGrid.Rows(i).Cells(3).Value),
-                    New SQLite.SQLiteParameter("@UnitPrice", DbGrid.Rows(i).Cells(4).Value),
-                    New SQLite.SQLiteParameter("@Amount", DbGrid.Rows(i).Cells(5).Value),
-                    New SQLite.SQLiteParameter("@TaxRate", DbGrid.Rows(i).Cells(6).Value),
-                    New SQLite.SQLiteParameter("@TaxAmount", DbGrid.Rows(i).Cells(7).Value),
-                    New SQLite.SQLiteParameter("@TotalAmount", Samount + Stax),
-                    New SQLite.SQLiteParameter("@InvoiceSource", "无票开票"),
-                    New SQLite.SQLiteParameter("@InvoiceType", "无票开票"),
-                    New SQLite.SQLiteParameter("@InvoiceStatus", "正常"),
-                    New SQLite.SQLiteParameter("@IsPositiveInvoice", "是"),
-                    New SQLite.SQLiteParameter("@InvoiceRiskLevel", "正常"),
-                    New SQLite.SQLiteParameter("@Issuer", "管理员"),
-                    New SQLite.SQLiteParameter("@Remark", Tbox_fpMemo.Text.Trim),
-                    New SQLite.SQLiteParameter("@TItem_name", DbGrid.Rows(i).Cells(0).Value),
-                    New SQLite.SQLiteParameter("@JXCodeName", Cmb_jxfplx.Text),
-                    New SQLite.SQLiteParameter("@JXCrkType", 0)
-                    }
+        ' All lines go in one transaction: a failure partway, such as an amount that is not a
+        ' number, stores none of them and leaves the bill open to be saved again.
+        DbHelper.conOpen()
+        DbHelper.BeginTran()
+        Try
+            For i As Integer = 0 To DbGrid.Rows.Count - 2
+                Select Case Cmb_jxfplx.Text
+                    Case "进项发票"
+                        zhisql = "INSERT INTO Invoices ( InvoiceCode, InvoiceNumber,DigitalInvoiceNumber,SellerTaxID, SellerName,BuyerTaxID, BuyerName,InvoiceDate,
+                                TaxClassificationCode,SpecificBusinessType, GoodsOrTaxableService,SpecificationModel,
+                                Unit, Quantity, UnitPrice, Amount,TaxRate,TaxAmount,TotalAmount,
+                                 InvoiceSource,InvoiceType,InvoiceStatus,IsPositiveInvoice, InvoiceRiskLevel,Issuer,
+                                Remark,TItem_name,JXCodeName,JXCrkType
+                                )
+                                 VALUES (@InvoiceCode,@InvoiceNumber,@DigitalInvoiceNumber,@SellerTaxID,@SellerName,@BuyerTaxID,@BuyerName,@InvoiceDate,
+                                @TaxClassificationCode,@SpecificBusinessType,@GoodsOrTaxableService,@SpecificationModel,
+                                @Unit,@Quantity,@UnitPrice,@Amount,@TaxRate,@TaxAmount,@TotalAmount,
+                                @InvoiceSource,@InvoiceType,@InvoiceStatus,@IsPositiveInvoice,@InvoiceRiskLevel,@Issuer,
+                                @Remark,@TItem_name,@JXCodeName,@JXCrkType
+                                ) "
+                        ' CDbl of an amount or tax that is not numeric throws here, and the earlier
+                        ' rows are rolled back.
+                        ' A spec never typed is stored as an empty text, as the import stores it: the
+                        ' invoice search joins it with ||, and NULL would hide the line.
+                        Dim Samount As Double = CDbl(DbGrid.Rows(i).Cells(5).Value)
+                        Dim Stax As Double = CDbl(DbGrid.Rows(i).Cells(7).Value)
+                        itmsp = New SQLite.SQLiteParameter() {
+                        New SQLite.SQLiteParameter("@InvoiceCode", Tbox_fpdm.Text.Trim),
+                        New SQLite.SQLiteParameter("@InvoiceNumber", Tbox_ptfphm.Text.Trim),
+                        New SQLite.SQLiteParameter("@DigitalInvoiceNumber", Tbox_fphm.Text.Trim),
+                        New SQLite.SQLiteParameter("@SellerTaxID", Tbox_xfsbh.Text.Trim),
+                        New SQLite.SQLiteParameter("@SellerName", Tbox_xfmc.Text.Trim),
+                        New SQLite.SQLiteParameter("@BuyerTaxID", Tbox_gfsbh.Text.Trim),
+                        New SQLite.SQLiteParameter("@BuyerName", Tbox_gfmc.Text.Trim),
+                        New SQLite.SQLiteParameter("@InvoiceDate", Tbox_kprq.Text.Trim),
+                        New SQLite.SQLiteParameter("@TaxClassificationCode", ""),
+                        New SQLite.SQLiteParameter("@SpecificBusinessType", ""),
+                        New SQLite.SQLiteParameter("@GoodsOrTaxableService", DbGrid.Rows(i).Cells(0).Value),
+                        New SQLite.SQLiteParameter("@SpecificationModel", If(DbGrid.Rows(i).Cells(1).Value, "")),
+                        New SQLite.SQLiteParameter("@Unit", DbGrid.Rows(i).Cells(2).Value),
+                        New SQLite.SQLiteParameter("@Quantity", DbGrid.Rows(i).Cells(3).Value),
+                        New SQLite.SQLiteParameter("@UnitPrice", DbGrid.Rows(i).Cells(4).Value),
+                        New SQLite.SQLiteParameter("@Amount", DbGrid.Rows(i).Cells(5).Value),
+                        New SQLite.SQLiteParameter("@TaxRate", DbGrid.Rows(i).Cells(6).Value),
+                        New SQLite.SQLiteParameter("@TaxAmount", DbGrid.Rows(i).Cells(7).Value),
+                        New SQLite.SQLiteParameter("@TotalAmount", Samount + Stax),
+                        New SQLite.SQLiteParameter("@InvoiceSource", "无票开票"),
+                        New SQLite.SQLiteParameter("@InvoiceType", "无票开票"),
+                        New SQLite.SQLiteParameter("@InvoiceStatus", "正常"),
+                        New SQLite.SQLiteParameter("@IsPositiveInvoice", "是"),
+                        New SQLite.SQLiteParameter("@InvoiceRiskLevel", "正常"),
+                        New SQLite.SQLiteParameter("@Issuer", "管理员"),
+                        New SQLite.SQLiteParameter("@Remark", Tbox_fpMemo.Text.Trim),
+                        New SQLite.SQLiteParameter("@TItem_name", DbGrid.Rows(i).Cells(0).Value),
+                        New SQLite.SQLiteParameter("@JXCodeName", Cmb_jxfplx.Text),
+                        New SQLite.SQLiteParameter("@JXCrkType", 0)
+                        }
 
-                Case "销项发票"
-                    zhisql = "INSERT INTO Invoices ( InvoiceCode, InvoiceNumber,DigitalInvoiceNumber,SellerTaxID, SellerName,BuyerTaxID, BuyerName,InvoiceDate,
-                            TaxClassificationCode,SpecificBusinessType, GoodsOrTaxableService,SpecificationModel,
-                            Unit, Quantity, UnitPrice, Amount,TaxRate,TaxAmount,TotalAmount,
-                             InvoiceSource,InvoiceType,InvoiceStatus,IsPositiveInvoice, InvoiceRiskLevel,Issuer,
-                            Remark,TItem_name,JXCodeName,JXCrkType
-                            )
-                             VALUES (@InvoiceCode,@InvoiceNumber,@DigitalInvoiceNumber,@SellerTaxID,@SellerName,@BuyerTaxID,@BuyerName,@InvoiceDate,
-                            @TaxClassificationCode,@SpecificBusinessType,@GoodsOrTaxableService,@SpecificationModel,
-                            @Unit,@Quantity,@UnitPrice,@Amount,@TaxRate,@TaxAmount,@TotalAmount,
-                            @InvoiceSource,@InvoiceType,@InvoiceStatus,@IsPositiveInvoice,@InvoiceRiskLevel,@Issuer,
-                            @Remark,@TItem_name,@JXCodeName,@JXCrkType
-                            ) "
-                    Dim Samount As Double = CDbl(DbGrid.Rows(i).Cells(5).Value)
-                    Dim Stax As Double = CDbl(DbGrid.Rows(i).Cells(7).Value)
-                    itmsp = New SQLite.SQLiteParameter() {
-                    New SQLite.SQLiteParameter("@InvoiceCode", Tbox_fpdm.Text.Trim),
-                    New SQLite.SQLiteParameter("@InvoiceNumber", Tbox_ptfphm.Text.Trim),
-                    New SQLite.SQLiteParameter("@DigitalInvoiceNumber", Tbox_fphm.Text.Trim),
-                    New SQLite.SQLiteParameter("@SellerTaxID", Tbox_xfsbh.Text.Trim),
-                    New SQLite.SQLiteParameter("@SellerName", Tbox_xfmc.Text.Trim),
-                    New SQLite.SQLiteParameter("@BuyerTaxID", Tbox_gfsbh.Text.Trim),
-                    New SQLite.SQLiteParameter("@BuyerName", Tbox_gfmc.Text.Trim),
-                    New SQLite.SQLiteParameter("@InvoiceDate", Tbox_kprq.Text.Trim),
-                    New SQLite.SQLiteParameter("@TaxClassificationCode", ""),
-                    New SQLite.SQLiteParameter("@SpecificBusinessType", ""),
-                    New SQLite.SQLiteParameter("@GoodsOrTaxableService", DbGrid.Rows(i).Cells(0).Value),
-                    New SQLite.SQLiteParameter("@SpecificationModel", If(DbGrid.Rows(i).Cells(1).Value, "")),
-                    New SQLite.SQLiteParameter("@Unit", DbGrid.Rows(i).Cells(2).Value),
-                    New SQLite.SQLiteParameter("@Quantity", DbGrid.Rows(i).Cells(3).Value),
-                    New SQLite.SQLiteParameter("@UnitPrice", DbGrid.Rows(i).Cells(4).Value),
-                    New SQLite.SQLiteParameter("@Amount", DbGrid.Rows(i).Cells(5).Value),
-                    New SQLite.SQLiteParameter("@TaxRate", DbGrid.Rows(i).Cells(6).Value),
-                    New SQLite.SQLiteParameter("@TaxAmount", DbGrid.Rows(i).Cells(7).Value),
-                    New SQLite.SQLiteParameter("@TotalAmount", Samount + Stax),
-                    New SQLite.SQLiteParameter("@InvoiceSource", "无票开票"),
-                    New SQLite.SQLiteParameter("@InvoiceType", "无票开票"),
-                    New SQLite.SQLiteParameter("@InvoiceStatus", "正常"),
-                    New SQLite.SQLiteParameter("@IsPositiveInvoice", "是"),
-                    New SQLite.SQLiteParameter("@InvoiceRiskLevel", "正常"),
-                    New SQLite.SQLiteParameter("@Issuer", "管理员"),
-                    New SQLite.SQLiteParameter("@Remark", Tbox_fpMemo.Text.Trim),
-                    New SQLite.SQLiteParameter("@TItem_name", DbGrid.Rows(i).Cells(0).Value),
-                    New SQLite.SQLiteParameter("@JXCodeName", Cmb_jxfplx.Text),
-                    New SQLite.SQLiteParameter("@JXCrkType", 0)
-                    }
-            End Select
+                    Case "销项发票"
+                        zhisql = "INSERT INTO Invoices ( InvoiceCode, InvoiceNumber,DigitalInvoiceNumber,SellerTaxID, SellerName,BuyerTaxID, BuyerName,InvoiceDate,
+                                TaxClassificationCode,SpecificBusinessType, GoodsOrTaxableService,SpecificationModel,
+                                Unit, Quantity, UnitPrice, Amount,TaxRate,TaxAmount,TotalAmount,
+                                 InvoiceSource,InvoiceType,InvoiceStatus,IsPositiveInvoice, InvoiceRiskLevel,Issuer,
+                                Remark,TItem_name,JXCodeName,JXCrkType
+                                )
+                                 VALUES (@InvoiceCode,@InvoiceNumber,@DigitalInvoiceNumber,@SellerTaxID,@SellerName,@BuyerTaxID,@BuyerName,@InvoiceDate,
+                                @TaxClassificationCode,@SpecificBusinessType,@GoodsOrTaxableService,@SpecificationModel,
+                                @Unit,@Quantity,@UnitPrice,@Amount,@TaxRate,@TaxAmount,@TotalAmount,
+                                @InvoiceSource,@InvoiceType,@InvoiceStatus,@IsPositiveInvoice,@InvoiceRiskLevel,@Issuer,
+                                @Remark,@TItem_name,@JXCodeName,@JXCrkType
+                                ) "
+                        Dim Samount As Double = CDbl(DbGrid.Rows(i).Cells(5).Value)
+                        Dim Stax As Double = CDbl(DbGrid.Rows(i).Cells(7).Value)
+                        itmsp = New SQLite.SQLiteParameter() {
+                        New SQLite.SQLiteParameter("@InvoiceCode", Tbox_fpdm.Text.Trim),
+                        New SQLite.SQLiteParameter("@InvoiceNumber", Tbox_ptfphm.Text.Trim),
+                        New SQLite.SQLiteParameter("@DigitalInvoiceNumber", Tbox_fphm.Text.Trim),
+                        New SQLite.SQLiteParameter("@SellerTaxID", Tbox_xfsbh.Text.Trim),
+                        New SQLite.SQLiteParameter("@SellerName", Tbox_xfmc.Text.Trim),
+                        New SQLite.SQLiteParameter("@BuyerTaxID", Tbox_gfsbh.Text.Trim),
+                        New SQLite.SQLiteParameter("@BuyerName", Tbox_gfmc.Text.Trim),
+                        New SQLite.SQLiteParameter("@InvoiceDate", Tbox_kprq.Text.Trim),
+                        New SQLite.SQLiteParameter("@TaxClassificationCode", ""),
+                        New SQLite.SQLiteParameter("@SpecificBusinessType", ""),
+                        New SQLite.SQLiteParameter("@GoodsOrTaxableService", DbGrid.Rows(i).Cells(0).Value),
+                        New SQLite.SQLiteParameter("@SpecificationModel", If(DbGrid.Rows(i).Cells(1).Value, "")),
+                        New SQLite.SQLiteParameter("@Unit", DbGrid.Rows(i).Cells(2).Value),
+                        New SQLite.SQLiteParameter("@Quantity", DbGrid.Rows(i).Cells(3).Value),
+                        New SQLite.SQLiteParameter("@UnitPrice", DbGrid.Rows(i).Cells(4).Value),
+                        New SQLite.SQLiteParameter("@Amount", DbGrid.Rows(i).Cells(5).Value),
+                        New SQLite.SQLiteParameter("@TaxRate", DbGrid.Rows(i).Cells(6).Value),
+                        New SQLite.SQLiteParameter("@TaxAmount", DbGrid.Rows(i).Cells(7).Value),
+                        New SQLite.SQLiteParameter("@TotalAmount", Samount + Stax),
+                        New SQLite.SQLiteParameter("@InvoiceSource", "无票开票"),
+                        New SQLite.SQLiteParameter("@InvoiceType", "无票开票"),
+                        New SQLite.SQLiteParameter("@InvoiceStatus", "正常"),
+                        New SQLite.SQLiteParameter("@IsPositiveInvoice", "是"),
+                        New SQLite.SQLiteParameter("@InvoiceRiskLevel", "正常"),
+                        New SQLite.SQLiteParameter("@Issuer", "管理员"),
+                        New SQLite.SQLiteParameter("@Remark", Tbox_fpMemo.Text.Trim),
+                        New SQLite.SQLiteParameter("@TItem_name", DbGrid.Rows(i).Cells(0).Value),
+                        New SQLite.SQLiteParameter("@JXCodeName", Cmb_jxfplx.Text),
+                        New SQLite.SQLiteParameter("@JXCrkType", 0)
+                        }
+                End Select
 
-            ' Each line opens and closes its own connection. A failure partway leaves the lines
-            ' already inserted in the table.
-            DbHelper.conOpen()
-            DbHelper.ExecuteCommand(zhisql, itmsp)
+                DbHelper.TranCmd(zhisql, itmsp)
+            Next
+            DbHelper.ExecuTran()
+        Catch ex As Exception
+            DbHelper.RollTran()
             DbHelper.conClose()
-        Next
+            MsgBox(ex.Message)
+            Exit Sub
+        End Try
+        DbHelper.conClose()
 
         ' After a save the form is locked until Btn_add starts a new bill.
         savectrol()
@@ -634,13 +644,13 @@ Public Class Frm_faPiao
         If AddEdit = "E" Then
             Select Case e.ColumnIndex
                 Case 3
-                    '售价 <> 0 其他变化联动
-                    If Val(DbGrid.Rows(e.RowIndex).Cells(4).Value) <> 0 Then
+                    '数量 <> 0 其他变化联动
+                    If Val(DbGrid.Rows(e.RowIndex).Cells(3).Value) <> 0 Then
                         DbGrid.Rows(e.RowIndex).Cells(4).Value = Val(DbGrid.Rows(e.RowIndex).Cells(5).Value) / Val(DbGrid.Rows(e.RowIndex).Cells(3).Value)
                     End If
                 Case 4
                     '售价 <> 0 其他变化联动
-                    If Val(DbGrid.Rows(e.RowIndex).Cells(3).Value) <> 0 Then
+                    If Val(DbGrid.Rows(e.RowIndex).Cells(4).Value) <> 0 Then
                         DbGrid.Rows(e.RowIndex).Cells(3).Value = Val(DbGrid.Rows(e.RowIndex).Cells(5).Value) / Val(DbGrid.Rows(e.RowIndex).Cells(4).Value)
                     End If
             End Select
@@ -666,7 +676,7 @@ Public Class Frm_faPiao
                 ' The rate cell is rewritten as "N%" on every change. Val reads only the leading
                 ' number, so "13%" becomes "13%" again rather than growing. Example: quantity 2 ×
                 ' price 100 gives amount 200, and at 13% the tax is 26.
-                Case 3, 4, 6
+                Case 3, 4, 5, 6
                     ' Step 1: 设置单元格的值为百分比字符串格式
                     DbGrid.Rows(e.RowIndex).Cells(6).Value = Val(DbGrid.Rows(e.RowIndex).Cells(6).Value) & "%"
 
@@ -753,13 +763,13 @@ Public Class Frm_faPiao
         End Try
     End Sub
     ''' <summary>
-    ''' Takes the first row whose name contains the chosen text and copies its sub_no into the tax
-    ''' ID box. If there is no match, rd(1) throws and the message is shown.
+    ''' Takes the row whose name is the chosen one and copies its sub_no into the tax ID box. If
+    ''' there is no match, rd(1) throws and the message is shown.
     ''' </summary>
     Private Sub Tbox_gfmc_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Tbox_gfmc.SelectedIndexChanged
         Try
             DbHelper.conOpen()
-            Dim _Str As String = "SELECT sup_name, sub_no, cust_code  FROM ar_supcustvip where sup_name like '%' || @itemname || '%'"
+            Dim _Str As String = "SELECT sup_name, sub_no, cust_code  FROM ar_supcustvip where sup_name = @itemname"
             Dim itmsp() As SQLite.SQLiteParameter = {New SQLite.SQLiteParameter("@itemname", Tbox_gfmc.Text)}
             rd = DbHelper.GetReader(_Str, itmsp)
             rd.Read()
@@ -775,7 +785,7 @@ Public Class Frm_faPiao
     Private Sub Tbox_xfmc_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Tbox_xfmc.SelectedIndexChanged
         Try
             DbHelper.conOpen()
-            Dim _Str As String = "SELECT sup_name, sub_no, cust_code  FROM ar_supcustvip where sup_name like '%' || @itemname || '%'"
+            Dim _Str As String = "SELECT sup_name, sub_no, cust_code  FROM ar_supcustvip where sup_name = @itemname"
             Dim itmsp() As SQLite.SQLiteParameter = {New SQLite.SQLiteParameter("@itemname", Tbox_xfmc.Text)}
             rd = DbHelper.GetReader(_Str, itmsp)
             rd.Read()
@@ -827,16 +837,16 @@ Public Class Frm_faPiao
         jdrow = e.RowIndex
     End Sub
     ''' <summary>
-    ''' Only an editable name cell gets the list. Visibility uses the item count from before
-    ''' AddListItem refills it.
+    ''' Only an editable name cell gets the list, shown once AddListItem has refilled it and only
+    ''' when it holds a match.
     ''' </summary>
     Private Sub ShowListBox(ByVal inputText As String, ByVal rowIndex As Integer)
         If Me.DbGrid.Rows(rowIndex).Cells(0).ReadOnly = False Then
             Dim cellRect As Rectangle = Me.DbGrid.GetCellDisplayRectangle(0, rowIndex, True)
             ListBox1.Location = New Point(Me.DbGrid.Location.X + cellRect.Left + 10, Me.DbGrid.Location.Y + cellRect.Top + ListBox1.Height)
             ListBox1.Width = Me.DbGrid.Columns(0).Width
-            ListBox1.Visible = ListBox1.Items.Count > 0
             AddListItem(inputText) ' 添加模糊搜索的项
+            ListBox1.Visible = ListBox1.Items.Count > 0
         End If
 
     End Sub

@@ -89,6 +89,8 @@ Public Class InvoiceExporter
             wbk.PrintPreview()
             DbHelper.conClose()
         Catch ex As Exception
+            DbHelper.conClose()
+            MsgBox(ex.Message)
         End Try
     End Sub
 End Class

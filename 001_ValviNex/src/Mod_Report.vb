@@ -347,7 +347,7 @@ Module Mod_Report
                      And InvoiceStatus<>'已作废'
                      And Date(InvoiceDate) >= Date(@NowDate)
                      And date(InvoiceDate) <= date(@EndDate)  
-                     And TItem_name || SellerName || TaxClassificationCode || SpecificationModel || Unit Like '%' || @quer || '%' 
+                     And TItem_name || SellerName Like '%' || @quer || '%' 
                  group by JXCodeName "
         Frm_Show(New Frm_Report, "采购汇总表（商品）", Frm_Main.TabControl, strsql)
     End Sub
@@ -355,7 +355,7 @@ Module Mod_Report
     Public Sub spcghzbrk()
         ' Per-item purchase sums from the R_ columns of da_jxc_daysum. The total follows the same
         ' one-or-none GROUP BY rule.
-        strsql = "SELECT TItem_name 货物或应税劳务合并名称  ,total(R_Quantity) 入库数量  ,total(R_Amount)  入库金额  ,total(R_TaxAmount)  入库税额  ,total(R_TotalAmount)  入库价税金额       FROM [da_jxc_daysum]  where JXCodeName='进项发票'  and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name like '%' || @quer || '%'  group by TItem_name UNION ALL SELECT '合计' 货物或应税劳务合并名称  ,sum(R_Quantity) 入库数量  ,sum(R_Amount)  入库金额  ,sum(R_TaxAmount)  入库税额  ,sum(R_TotalAmount)  入库价税金额       FROM [da_jxc_daysum]  where JXCodeName='进项发票'  and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name  || TaxClassificationCode || SpecificationModel || Unit  like '%' || @quer || '%'  group by JXCodeName"
+        strsql = "SELECT TItem_name 货物或应税劳务合并名称  ,total(R_Quantity) 入库数量  ,total(R_Amount)  入库金额  ,total(R_TaxAmount)  入库税额  ,total(R_TotalAmount)  入库价税金额       FROM [da_jxc_daysum]  where JXCodeName='进项发票'  and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name like '%' || @quer || '%'  group by TItem_name UNION ALL SELECT '合计' 货物或应税劳务合并名称  ,sum(R_Quantity) 入库数量  ,sum(R_Amount)  入库金额  ,sum(R_TaxAmount)  入库税额  ,sum(R_TotalAmount)  入库价税金额       FROM [da_jxc_daysum]  where JXCodeName='进项发票'  and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name like '%' || @quer || '%'  group by JXCodeName"
         Frm_Show(New Frm_Report, "采购汇总表（商品）", Frm_Main.TabControl, strsql)
     End Sub
     Public Sub dwcghzb()
@@ -384,13 +384,13 @@ Module Mod_Report
                      And InvoiceStatus<>'已作废'
                      And Date(InvoiceDate) >= Date(@NowDate)
                      And date(InvoiceDate) <= date(@EndDate)  
-                     And TItem_name || SellerName || TaxClassificationCode || SpecificationModel || Unit  Like '%' || @quer || '%' 
+                     And TItem_name || SellerName Like '%' || @quer || '%' 
                  group by JXCodeName "
         Frm_Show(New Frm_Report, "采购汇总表（单位）", Frm_Main.TabControl, strsql)
     End Sub
     Public Sub dwcghzbrk()
         ' Purchase sums per WldwName from the R_ columns of da_jxc_daysum.
-        strsql = "Select WldwName 往来单位名称  ,total(R_Quantity) 入库数量  ,total(R_Amount)  入库金额   ,total(R_TaxAmount)  入库税额  ,total(R_TotalAmount)  入库价税金额       FROM [da_jxc_daysum]  where JXCodeName='进项发票' and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name like '%' || @quer || '%'  group by WldwName UNION ALL Select '合计' as  往来单位名称  ,sum(R_Quantity) 入库数量  ,sum(R_Amount)  入库金额   ,sum(R_TaxAmount)  入库税额  ,sum(R_TotalAmount)  入库价税金额       FROM [da_jxc_daysum]  where JXCodeName='进项发票' and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name || TaxClassificationCode || SpecificationModel || Unit like '%' || @quer || '%'  group by JXCodeName "
+        strsql = "Select WldwName 往来单位名称  ,total(R_Quantity) 入库数量  ,total(R_Amount)  入库金额   ,total(R_TaxAmount)  入库税额  ,total(R_TotalAmount)  入库价税金额       FROM [da_jxc_daysum]  where JXCodeName='进项发票' and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name like '%' || @quer || '%'  group by WldwName UNION ALL Select '合计' as  往来单位名称  ,sum(R_Quantity) 入库数量  ,sum(R_Amount)  入库金额   ,sum(R_TaxAmount)  入库税额  ,sum(R_TotalAmount)  入库价税金额       FROM [da_jxc_daysum]  where JXCodeName='进项发票' and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name like '%' || @quer || '%'  group by JXCodeName "
         Frm_Show(New Frm_Report, "采购汇总表（单位）", Frm_Main.TabControl, strsql)
     End Sub
 
@@ -440,7 +440,7 @@ Module Mod_Report
                   And InvoiceStatus<>'已作废'
                   And Date(InvoiceDate) >= Date(@NowDate)
                   And date(InvoiceDate) <= date(@EndDate)  
-                  And InvoiceDate||InvoiceCode||InvoiceNumber||DigitalInvoiceNumber|| TaxClassificationCode || SpecificationModel || Unit ||  BuyerTaxID||BuyerName||TItem_name||Unit like '%' || @quer || '%' "
+                  And InvoiceDate||InvoiceCode||InvoiceNumber||DigitalInvoiceNumber|| BuyerTaxID||BuyerName||TItem_name||Unit like '%' || @quer || '%' "
         Frm_Show(New Frm_Report, "销售明细表", Frm_Main.TabControl, strsql)
     End Sub
     Public Sub xsmxbrk()
@@ -528,7 +528,7 @@ Module Mod_Report
 
     Public Sub spxshzbrk()
         ' Per-item sales sums from the C_ columns, plus summed K_GrossProfit.
-        strsql = "SELECT TItem_name 货物或应税劳务合并名称  ,total(C_Quantity) 出库数量  ,total(C_Amount)  出库金额   ,total(C_TaxAmount)  出库税额  ,total(C_TotalAmount)  出库价税金额      ,total(K_GrossProfit) 不含税销售毛利额  FROM [da_jxc_daysum]  where JXCodeName='销项发票'  and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name like '%' || @quer || '%'  group by TItem_name UNION ALL SELECT '合计' as 货物或应税劳务合并名称  ,sum(C_Quantity) 出库数量  ,sum(C_Amount)  出库金额  ,sum(C_TaxAmount)  出库税额  ,sum(C_TotalAmount)  出库价税金额  ,sum(K_GrossProfit) 不含税销售毛利额  FROM [da_jxc_daysum]  where JXCodeName='销项发票'  and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name  || TaxClassificationCode || SpecificationModel || Unit like '%' ||  @quer || '%'  group by JXCodeName"
+        strsql = "SELECT TItem_name 货物或应税劳务合并名称  ,total(C_Quantity) 出库数量  ,total(C_Amount)  出库金额   ,total(C_TaxAmount)  出库税额  ,total(C_TotalAmount)  出库价税金额      ,total(K_GrossProfit) 不含税销售毛利额  FROM [da_jxc_daysum]  where JXCodeName='销项发票'  and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name like '%' || @quer || '%'  group by TItem_name UNION ALL SELECT '合计' as 货物或应税劳务合并名称  ,sum(C_Quantity) 出库数量  ,sum(C_Amount)  出库金额  ,sum(C_TaxAmount)  出库税额  ,sum(C_TotalAmount)  出库价税金额  ,sum(K_GrossProfit) 不含税销售毛利额  FROM [da_jxc_daysum]  where JXCodeName='销项发票'  and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name like '%' ||  @quer || '%'  group by JXCodeName"
         Frm_Show(New Frm_Report, "销售汇总表（商品）", Frm_Main.TabControl, strsql)
     End Sub
 
@@ -558,7 +558,7 @@ Module Mod_Report
                  And InvoiceStatus<>'已作废'
                  And Date(InvoiceDate) >= Date(@NowDate)  
                  and date(InvoiceDate) <= date(@EndDate)  
-                 And TItem_name || BuyerName || TaxClassificationCode || SpecificationModel || Unit like '%' || @quer || '%'  
+                 And TItem_name || BuyerName like '%' || @quer || '%'  
                 group by JXCodeName
 
 "
@@ -566,7 +566,7 @@ Module Mod_Report
     End Sub
     Public Sub dwxshzbrk()
         ' Sales sums per WldwName from the C_ columns, plus summed K_GrossProfit.
-        strsql = "Select WldwName 往来单位名称  ,total(C_Quantity) 出库数量  ,total(C_Amount)  出库金额   ,total(C_TaxAmount)  出库税额  ,total(C_TotalAmount)  出库价税金额      ,total(K_GrossProfit) 不含税销售毛利额  FROM [da_jxc_daysum]  where JXCodeName='销项发票' and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name like '%' || @quer || '%'  group by WldwName  UNION ALL Select '合计' as  往来单位名称  ,sum(C_Quantity) 出库数量  ,sum(C_Amount)  出库金额   ,sum(C_TaxAmount)  出库税额  ,sum(C_TotalAmount)  出库价税金额      ,sum(K_GrossProfit) 不含税销售毛利额  FROM [da_jxc_daysum]  where JXCodeName='销项发票' and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name || TaxClassificationCode || SpecificationModel || Unit like '%' || @quer || '%'  group by JXCodeName"
+        strsql = "Select WldwName 往来单位名称  ,total(C_Quantity) 出库数量  ,total(C_Amount)  出库金额   ,total(C_TaxAmount)  出库税额  ,total(C_TotalAmount)  出库价税金额      ,total(K_GrossProfit) 不含税销售毛利额  FROM [da_jxc_daysum]  where JXCodeName='销项发票' and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name like '%' || @quer || '%'  group by WldwName  UNION ALL Select '合计' as  往来单位名称  ,sum(C_Quantity) 出库数量  ,sum(C_Amount)  出库金额   ,sum(C_TaxAmount)  出库税额  ,sum(C_TotalAmount)  出库价税金额      ,sum(K_GrossProfit) 不含税销售毛利额  FROM [da_jxc_daysum]  where JXCodeName='销项发票' and  date(InvoiceDate) >= date(@NowDate)  and date(InvoiceDate) <= date(@EndDate)  and TItem_name like '%' || @quer || '%'  group by JXCodeName"
         Frm_Show(New Frm_Report, "销售汇总表（单位）", Frm_Main.TabControl, strsql)
     End Sub
 

@@ -45,13 +45,16 @@ Public Class Class_DataGridViewFilter
         AddHandler DbGrid.Scroll, AddressOf DbGrid_Scroll
     End Sub
     Private Sub DbGrid_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs)
+        ' The last header's combo box is disposed, not only removed, so its window is released.
+        If currentComboBox IsNot Nothing Then currentComboBox.Dispose()
         DbGrid.Controls.Clear()
         Dim columnIndex As Integer = e.ColumnIndex
         Dim filterComboBox As New ComboBox()
         Dim uniqueValues As New List(Of String)()
         For Each row As DataGridViewRow In DbGrid.Rows
             If Not row.IsNewRow Then
-                Dim value As String = row.Cells(columnIndex).Value.ToString()
+                ' A cell never filled holds Nothing, which lists as an empty value.
+                Dim value As String = Convert.ToString(row.Cells(columnIndex).Value)
                 If Not uniqueValues.Contains(value) Then
                     uniqueValues.Add(value)
                 End If
@@ -75,9 +78,13 @@ Public Class Class_DataGridViewFilter
         currentComboBox = filterComboBox
     End Sub
     Private Sub ApplyFilter(ByVal columnIndex As Integer, ByVal filterValue As String)
+        ' The current row cannot be hidden, so the current cell moves to a row that stays.
+        Dim keep As DataGridViewRow = DbGrid.Rows.Cast(Of DataGridViewRow).First(Function(r) filterValue = "All" Or Convert.ToString(r.Cells(columnIndex).Value) = filterValue)
+        keep.Visible = True
+        DbGrid.CurrentCell = keep.Cells(columnIndex)
         For Each row As DataGridViewRow In DbGrid.Rows
             If Not row.IsNewRow Then
-                Dim cellValue As String = row.Cells(columnIndex).Value.ToString()
+                Dim cellValue As String = Convert.ToString(row.Cells(columnIndex).Value)
                 If filterValue = "All" Or cellValue = filterValue Then
                     row.Visible = True
                 Else
@@ -168,6 +175,8 @@ Public Class DataGridViewFilter
 
     Private Sub DataGridView_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs)
         ' Xóa Combobox nếu có yêu cầu lọc trước khi tạo Combobox mới
+        ' The last one is disposed, not only removed, so its window is released.
+        If currentComboBox IsNot Nothing Then currentComboBox.Dispose()
         dataGridView.Controls.Clear()
         ' Get the column index that was clicked
         Dim columnIndex As Integer = e.ColumnIndex
@@ -180,7 +189,8 @@ Public Class DataGridViewFilter
         Dim uniqueValues As New List(Of String)()
         For Each row As DataGridViewRow In dataGridView.Rows
             If Not row.IsNewRow Then
-                Dim value As String = row.Cells(columnIndex).Value.ToString()
+                ' A cell never filled holds Nothing, which lists as an empty value.
+                Dim value As String = Convert.ToString(row.Cells(columnIndex).Value)
 
                 ' Add the value to the unique values list if it's not already present
                 If Not uniqueValues.Contains(value) Then
@@ -222,14 +232,15 @@ Public Class DataGridViewFilter
     Private Sub ApplyFilter(ByVal columnIndex As Integer, ByVal filterValue As String)
         Try
             ' The current row cannot be hidden, so the current cell moves to a row that stays.
-            Dim keep As DataGridViewRow = dataGridView.Rows.Cast(Of DataGridViewRow).First(Function(r) filterValue = "All" Or r.Cells(columnIndex).Value.ToString() = filterValue)
+            Dim keep As DataGridViewRow = dataGridView.Rows.Cast(Of DataGridViewRow).First(Function(r) filterValue = "All" Or Convert.ToString(r.Cells(columnIndex).Value) = filterValue)
             keep.Visible = True
             dataGridView.CurrentCell = keep.Cells(columnIndex)
 
             ' Apply the filter based on the selected filter value
             For Each row As DataGridViewRow In dataGridView.Rows
-
-                Dim cellValue As String = row.Cells(columnIndex).Value.ToString()
+                ' The new-row placeholder holds no value and cannot be hidden.
+                If row.IsNewRow Then Continue For
+                Dim cellValue As String = Convert.ToString(row.Cells(columnIndex).Value)
 
                 ' Check if the cell value matches the filter value
                 If filterValue = "All" Or cellValue = filterValue Then
@@ -241,7 +252,7 @@ Public Class DataGridViewFilter
                 End If
             Next
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub DataGridView_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)

@@ -22,8 +22,9 @@ Public Class Class_ReadExcel
             Using package As New ExcelPackage(New FileInfo(filePath))
                 Dim worksheet As ExcelWorksheet = package.Workbook.Worksheets(1)
                 ' The existing row count is taken before any rows are added, so imported rows are
-                ' appended after them.
-                Dim drows As Integer = dbgrid.Rows.Count
+                ' appended after them. A grid that lets users add rows keeps its new-row placeholder
+                ' last: Rows.Add puts each row before it, so the placeholder is not counted.
+                Dim drows As Integer = dbgrid.Rows.Count - If(dbgrid.AllowUserToAddRows, 1, 0)
                 If mm.EncryptDes(lika) <> xtcsh.Pub_LiKey Then
                     MessageBox.Show("该软件还没有注册,只能导入500条数据，请打开账套管理，找到机器码发送给register@vendor.example，并联系微信：wechat_example，申请注册码。", "注册提醒", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     ' n is the last loop index, not a count. Sheet row 1 is the header and
@@ -94,7 +95,7 @@ Public Class Class_report
             New SQLite.SQLiteParameter("@quer", Trim(TextBox_quer.Text))
         }
             Dim dtb As DataTable = DbHelper.GetDataTable(RetrieveSQL, parameters.ToArray())
-            dtb.PrimaryKey = New DataColumn() {dtb.Columns("id")}
+            dtb.PrimaryKey = New DataColumn() {dtb.Columns("系统序号")}
             ' The filled DataTable needs no open connection, so it is closed before binding.
             DbHelper.conClose()
             ' When called from a worker thread, binding is marshalled to the grid's UI thread.

@@ -285,7 +285,8 @@ Module xtcsh
                     Rmbzx = Rmbzx & "零"
                 End If
             End If
-            If i = PD - 2 And Val(Mid(Zhuan, PD - 2, 1)) = 0 Then
+            ' No 元 for an amount below one yuan (a zero integer part), save for zero itself.
+            If i = PD - 2 And Val(Mid(Zhuan, PD - 2, 1)) = 0 And (PD > 3 Or Rmb = 0) Then
                 Rmbzx = Rmbzx & Mid(Sz, 3, 1)
             End If
             If i = PD - 2 And Val(Mid(Zhuan, PD - 2, 1)) > 0 Then
@@ -312,12 +313,15 @@ Module xtcsh
         End If
     End Function
 
+    Private ReadOnly OrderRandom As New Random()
     Public Function GetOrderNumber(selectedDate As DateTime, ByVal XJ As String) As String
         ' 使用selectedDate获取日期，并定义orderNumber、datePart和timePart变量
         Dim datePart As String = selectedDate.ToString("yyyyMMdd")
         Dim timePart As String = DateTime.Now.ToString("HHmmss")
 
-        Dim random As New Random()
+        ' One generator for every call: a new one per call is seeded from the clock, and numbers
+        ' made within the same moment would repeat.
+        Dim random As Random = OrderRandom
         Dim randomNumber As String = random.Next(1000, 9999).ToString()
 
         ' 将当前日期和时间与选择的日期拼接，再将随机数拼接，得到最后的新单号

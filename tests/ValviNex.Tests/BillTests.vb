@@ -33,6 +33,7 @@ Public Class BillTests
     Public Sub New_purchase_bill_computes_checks_saves_and_locks()
         Ui.Run(Sub()
                    Dim main = LoginNewBook()
+                   Import(Purchase, Line(Purchase, "FP-1", "2024-05-01", "供应商甲乙", "商品X", 1, 1), Line(Purchase, "FP-2", "2024-05-01", "供应商甲", "商品X", 1, 1))
                    Dim bill = NewBill(main, main.Button1, "LKLb_Cgfkgl")
                    Assert.Equal("进项发票", bill.Cmb_jxfplx.Text)
                    Assert.StartsWith("J", bill.Tbox_fphm.Text)
@@ -42,7 +43,9 @@ Public Class BillTests
                    bill.Tbox_gfmc.Text = "本公司" : bill.Tbox_gfsbh.Text = "TAX-本公司"
                    bill.Btn_Save.PerformClick()
                    Assert.Contains("请输入销货方名称和识别号！", Messages)
-                   bill.Tbox_xfmc.Text = "供应商甲" : bill.Tbox_xfsbh.Text = "TAX-供应商甲"
+                   ' The seller's own tax ID, not that of a party whose name holds his.
+                   bill.Tbox_xfmc.SelectedItem = "供应商甲"
+                   Assert.Equal("TAX-供应商甲", bill.Tbox_xfsbh.Text)
                    bill.Btn_Save.PerformClick()
                    Assert.Contains("表格信息不完善！", Messages)
 
@@ -54,14 +57,24 @@ Public Class BillTests
                    Assert.Equal({"3", "250", "32.5"}, {3, 5, 7}.Select(Function(c) bill.DbGrid.Rows(2).Cells(c).Value.ToString()))
                    Assert.Equal("282.5", bill.Tbxo_TotalXx.Text)
                    Assert.Equal("貳佰捌拾貳元伍角", bill.Tbox_TotalDX.Text)
+                   ' An amount typed in gives the price and the tax.
+                   Edit(bill.DbGrid, 1, 5, "60")
+                   Assert.Equal({"60", "7.8"}, {4, 7}.Select(Function(c) bill.DbGrid.Rows(1).Cells(c).Value.ToString()))
+                   Assert.Equal("293.8", bill.Tbxo_TotalXx.Text)
 
                    Dim number = bill.Tbox_fphm.Text
                    bill.Tbox_fphm.Text = ""
                    bill.Btn_Save.PerformClick()
                    Assert.Contains("请输入发票号！", Messages)
                    bill.Tbox_fphm.Text = number
+                   ' A tax that is not a number stores no line at all, and the bill can be saved again.
+                   ' (Set directly: Mono's grid refuses typed text in a cell that holds a number.)
+                   bill.DbGrid.Rows(1).Cells(7).Value = "x"
                    bill.Btn_Save.PerformClick()
-                   Assert.Equal("进项发票 商品A 2 200 226|进项发票 商品B 1 50 56.5",
+                   Assert.Equal(0L, Scalar("select count(*) from Invoices where DigitalInvoiceNumber = '" & number & "'"))
+                   bill.DbGrid.Rows(1).Cells(7).Value = 7.8
+                   bill.Btn_Save.PerformClick()
+                   Assert.Equal("进项发票 商品A 2 200 226|进项发票 商品B 1 60 67.8",
                                 Scalar("select group_concat(JXCodeName || ' ' || TItem_name || ' ' || Quantity || ' ' || Amount || ' ' || TotalAmount, '|') from Invoices where DigitalInvoiceNumber = '" & number & "'"))
                    Assert.False(bill.Btn_Save.Enabled)
                    Assert.True(bill.DbGrid.ReadOnly)
@@ -101,14 +114,17 @@ Public Class BillTests
     Public Sub New_sales_bill_from_the_sales_page_is_saved_as_a_sale()
         Ui.Run(Sub()
                    Dim main = LoginNewBook()
+                   Import(Sale, Line(Sale, "FP-1", "2024-05-01", "客户丙乙", "商品X", 1, 1), Line(Sale, "FP-2", "2024-05-01", "客户丙", "商品X", 1, 1))
                    Dim bill = NewBill(main, main.Button2, "LinkLabel2")
                    Assert.Equal("销项发票", bill.Cmb_jxfplx.Text)
                    Assert.StartsWith("X", bill.Tbox_fphm.Text)
-                   bill.Tbox_gfmc.Text = "客户丙" : bill.Tbox_gfsbh.Text = "TAX-客户丙"
+                   ' The buyer's own tax ID, not that of a party whose name holds his.
+                   bill.Tbox_gfmc.SelectedItem = "客户丙"
+                   Assert.Equal("TAX-客户丙", bill.Tbox_gfsbh.Text)
                    bill.Tbox_xfmc.Text = "本公司" : bill.Tbox_xfsbh.Text = "TAX-本公司"
                    Type(bill, 0, "商品A", "个", "3", "20", "13")
                    bill.Btn_Save.PerformClick()
-                   Assert.Equal("销项发票 客户丙 60", Scalar("select JXCodeName || ' ' || BuyerName || ' ' || Amount from Invoices"))
+                   Assert.Equal("销项发票 客户丙 TAX-客户丙 60", Scalar("select JXCodeName || ' ' || BuyerName || ' ' || BuyerTaxID || ' ' || Amount from Invoices where TItem_name = '商品A'"))
                End Sub)
     End Sub
 
@@ -126,6 +142,8 @@ Public Class BillTests
                    Edit(bill.DbGrid, 0, 3, "4")
                    Assert.Equal("箱 4 27.5", Scalar("select Unit || ' ' || Quantity || ' ' || UnitPrice from Invoices where InvoiceNumber = '00012345'"))
                    Assert.Equal("4", bill.DbGrid.Rows(1).Cells(3).Value.ToString())
+                   Edit(bill.DbGrid, 0, 3, "0")
+                   Assert.Equal("0 27.5", Scalar("select Quantity || ' ' || UnitPrice from Invoices where InvoiceNumber = '00012345'"))
 
                    ' Leaves the cell for the next (which starts editing) and closes the tab: the tab strip stays whole.
                    bill.DbGrid.CurrentCell = bill.DbGrid.Rows(0).Cells(4)
@@ -168,6 +186,17 @@ Public Class BillTests
                    Dim unsaved = NewBill(main, main.Button1, "LKLb_Cgfkgl")
                    unsaved.Btn_Print.PerformClick()
                    Assert.Contains("无数据，不能打印！", Messages)
+
+                   ' Without its template the print shows why it failed.
+                   Dim template = Path.Combine(Folder, "Invoices.xlsx")
+                   File.Move(template, template & ".away")
+                   Try
+                       Dim shown = Messages.Count
+                       Open(main, "FP-7").Btn_Print.PerformClick()
+                       Assert.Equal(shown + 1, Messages.Count)
+                   Finally
+                       File.Move(template & ".away", template)
+                   End Try
                End Sub)
     End Sub
 End Class

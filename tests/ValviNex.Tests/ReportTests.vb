@@ -95,6 +95,18 @@ Public Class ReportTests
                    Fire(form.TextBox_quer, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
                    Assert.Equal(10D, Total(form, "入库数量"))
                    Assert.Equal(2, form.DbGrid.Rows.Count)
+
+                   ' A text found only in a line's spec lists no line, so no total may count it.
+                   Dim bought = Line(Purchase, "FP-M1", "2024-04-01", "供应商甲", "商品A", 1, 10)
+                   Dim sold = Line(Sale, "FP-M2", "2024-04-02", "客户丙", "商品A", 1, 15)
+                   bought(12) = "M8" : sold(12) = "M8"
+                   Import(Purchase, bought)
+                   Import(Sale, sold)
+                   Post(#4/30/2024#)
+                   For Each report In New Action() {AddressOf Mod_Report.spcghzb, AddressOf Mod_Report.spcghzbrk, AddressOf Mod_Report.dwcghzb, AddressOf Mod_Report.dwcghzbrk,
+                                                    AddressOf Mod_Report.xsmxb, AddressOf Mod_Report.spxshzbrk, AddressOf Mod_Report.dwxshzb, AddressOf Mod_Report.dwxshzbrk}
+                       Assert.True(Rows(Show(report, "M8")).All(Function(r) IsTotal(r) AndAlso r.Cells.Cast(Of DataGridViewCell).All(Function(c) IsDBNull(c.Value) OrElse TypeOf c.Value Is String)), report.Method.Name)
+                   Next
                End Sub)
     End Sub
 

@@ -1,3 +1,6 @@
+Imports System.Data.SQLite
+Imports System.IO
+
 ''' <summary>The settings page: counts, products, merging, parties, batch rename, cancel posting, reset.</summary>
 Public Class SettingsTests
 
@@ -177,8 +180,25 @@ Public Class SettingsTests
                                             reset.Button_quer.PerformClick()
                                             reset.Button1.PerformClick()
                                         End Sub)
-                   ClickLink(OpenPage(Of Frm_M_XT)(main, main.Button5).LinkLabel6)
+                   Dim page = OpenPage(Of Frm_M_XT)(main, main.Button5)
+                   ClickLink(page.LinkLabel6)
                    Assert.Contains("系统已重置数据！", Messages)
+                   Assert.Equal("0,5,3,0", counts())
+
+                   ' A book that another program holds: the error is shown, and nothing is deleted.
+                   Using other As New SQLiteConnection("Data Source=" & Path.Combine(Folder, "data", "测试账套"))
+                       other.Open()
+                       other.BeginTransaction()
+                       Ui.When(Of Frm_XTCZ)(Sub(reset)
+                                                reset.Chk_KC.Checked = True
+                                                Answers.Enqueue(DialogResult.Yes)
+                                                reset.Button_quer.PerformClick()
+                                                reset.Button1.PerformClick()
+                                            End Sub)
+                       Dim shown = Messages.Count
+                       ClickLink(page.LinkLabel6)
+                       Assert.Equal(shown + 2, Messages.Count)
+                   End Using
                    Assert.Equal("0,5,3,0", counts())
                End Sub)
     End Sub

@@ -23,6 +23,12 @@ Public Class StartTests
                    Assert.Contains("发现新版本，是否现在升级？", Messages)
                    Assert.Contains(Messages, Function(m) m.StartsWith("该软件还没有注册"))
                    Assert.True(LoginForm().Visible)
+
+                   ' Versions compare as numbers: 1.10.0 is newer than the server's 1.2.0.
+                   Discard(LoginForm())
+                   File.WriteAllText(xml, File.ReadAllText(xml).Replace("<HCVer>1.1.0</HCVer>", "<HCVer>1.10.0</HCVer>"))
+                   ShowLogin()
+                   Assert.Single(Messages, "发现新版本，是否现在升级？")
                End Sub)
     End Sub
 
