@@ -40,7 +40,7 @@ Partial Class Form1
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Panel2 = New System.Windows.Forms.Panel()
         Me.BackgroundWorker1 = New System.ComponentModel.BackgroundWorker()
-        Me.Panel_b0tton = New System.Windows.Forms.Panel()
+        Me.Panel_Bottom = New System.Windows.Forms.Panel()
         Me.Panel_Right = New System.Windows.Forms.Panel()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.PN_OC = New System.Windows.Forms.Panel()
@@ -224,15 +224,15 @@ Partial Class Form1
         Me.Panel2.Size = New System.Drawing.Size(764, 2)
         Me.Panel2.TabIndex = 98
         '
-        'Panel_b0tton
+        'Panel_Bottom
         '
-        Me.Panel_b0tton.BackColor = System.Drawing.Color.Gainsboro
-        Me.Panel_b0tton.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.Panel_b0tton.Location = New System.Drawing.Point(0, 342)
-        Me.Panel_b0tton.Margin = New System.Windows.Forms.Padding(4, 3, 4, 3)
-        Me.Panel_b0tton.Name = "Panel_b0tton"
-        Me.Panel_b0tton.Size = New System.Drawing.Size(767, 2)
-        Me.Panel_b0tton.TabIndex = 96
+        Me.Panel_Bottom.BackColor = System.Drawing.Color.Gainsboro
+        Me.Panel_Bottom.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.Panel_Bottom.Location = New System.Drawing.Point(0, 342)
+        Me.Panel_Bottom.Margin = New System.Windows.Forms.Padding(4, 3, 4, 3)
+        Me.Panel_Bottom.Name = "Panel_Bottom"
+        Me.Panel_Bottom.Size = New System.Drawing.Size(767, 2)
+        Me.Panel_Bottom.TabIndex = 96
         '
         'Panel_Right
         '
@@ -300,7 +300,7 @@ Partial Class Form1
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.PN_OC)
         Me.Controls.Add(Me.Panel_Left)
-        Me.Controls.Add(Me.Panel_b0tton)
+        Me.Controls.Add(Me.Panel_Bottom)
         Me.Controls.Add(Me.Panel_Right)
         Me.Controls.Add(Me.Panel3)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
@@ -335,7 +335,7 @@ Partial Class Form1
     Friend WithEvents Label2 As Label
     Friend WithEvents Panel2 As Panel
     Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
-    Friend WithEvents Panel_b0tton As Panel
+    Friend WithEvents Panel_Bottom As Panel
     Friend WithEvents Panel_Right As Panel
     Friend WithEvents Timer1 As Timer
     Public WithEvents PN_OC As Panel
