@@ -129,10 +129,9 @@ Public Class Form1
                     Me.Button_Update.Text = "开始升级"
 
                 Else
-                    Dim iret As Long
                     ' Waits until 7z.exe has unpacked the archive, however long that takes, before
                     ' the update is reported complete and the main program may start.
-                    iret = Shell("""" & Application.StartupPath & "/7z.exe"" x -y -aoa  " & """" & Replace(DownFile(0).File, """", "") & """", AppWinStyle.Hide, True)
+                    Shell("""" & Application.StartupPath & "/7z.exe"" x -y -aoa  " & """" & Replace(DownFile(0).File, """", "") & """", AppWinStyle.Hide, True)
                     Threading.Thread.Sleep(1000)
                     Application.DoEvents()
                     Me.Label1.Text = "下载完成"
