@@ -24,7 +24,7 @@ Partial Class Frm_Main
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Frm_Main))
         Me.Panel2 = New System.Windows.Forms.Panel()
-        Me.Panle = New System.Windows.Forms.Panel()
+        Me.Panel_User = New System.Windows.Forms.Panel()
         Me.Lb_User = New System.Windows.Forms.Label()
         Me.LB_accuser = New System.Windows.Forms.Label()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
@@ -37,7 +37,7 @@ Partial Class Frm_Main
         Me.Button4 = New System.Windows.Forms.Button()
         Me.Button5 = New System.Windows.Forms.Button()
         Me.Panel2.SuspendLayout()
-        Me.Panle.SuspendLayout()
+        Me.Panel_User.SuspendLayout()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.TabControl.SuspendLayout()
         Me.FlowLayoutPanel1.SuspendLayout()
@@ -46,7 +46,7 @@ Partial Class Frm_Main
         'Panel2
         '
         Me.Panel2.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(97, Byte), Integer), CType(CType(178, Byte), Integer))
-        Me.Panel2.Controls.Add(Me.Panle)
+        Me.Panel2.Controls.Add(Me.Panel_User)
         Me.Panel2.Controls.Add(Me.PictureBox1)
         Me.Panel2.Dock = System.Windows.Forms.DockStyle.Top
         Me.Panel2.Location = New System.Drawing.Point(0, 0)
@@ -55,16 +55,16 @@ Partial Class Frm_Main
         Me.Panel2.Size = New System.Drawing.Size(1071, 87)
         Me.Panel2.TabIndex = 1
         '
-        'Panle
+        'Panel_User
         '
-        Me.Panle.Controls.Add(Me.Lb_User)
-        Me.Panle.Controls.Add(Me.LB_accuser)
-        Me.Panle.Dock = System.Windows.Forms.DockStyle.Right
-        Me.Panle.Location = New System.Drawing.Point(496, 0)
-        Me.Panle.Margin = New System.Windows.Forms.Padding(4)
-        Me.Panle.Name = "Panle"
-        Me.Panle.Size = New System.Drawing.Size(575, 87)
-        Me.Panle.TabIndex = 7
+        Me.Panel_User.Controls.Add(Me.Lb_User)
+        Me.Panel_User.Controls.Add(Me.LB_accuser)
+        Me.Panel_User.Dock = System.Windows.Forms.DockStyle.Right
+        Me.Panel_User.Location = New System.Drawing.Point(496, 0)
+        Me.Panel_User.Margin = New System.Windows.Forms.Padding(4)
+        Me.Panel_User.Name = "Panel_User"
+        Me.Panel_User.Size = New System.Drawing.Size(575, 87)
+        Me.Panel_User.TabIndex = 7
         '
         'Lb_User
         '
@@ -256,7 +256,7 @@ Partial Class Frm_Main
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
         Me.Panel2.ResumeLayout(False)
-        Me.Panle.ResumeLayout(False)
+        Me.Panel_User.ResumeLayout(False)
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.TabControl.ResumeLayout(False)
         Me.FlowLayoutPanel1.ResumeLayout(False)
@@ -273,7 +273,7 @@ Partial Class Frm_Main
     Friend WithEvents TabPage1 As TabPage
     Friend WithEvents FlowLayoutPanel1 As FlowLayoutPanel
     Friend WithEvents PictureBox1 As PictureBox
-    Friend WithEvents Panle As Panel
+    Friend WithEvents Panel_User As Panel
     Friend WithEvents LB_accuser As Label
     Friend WithEvents Lb_User As Label
 End Class

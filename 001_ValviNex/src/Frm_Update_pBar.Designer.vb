@@ -25,7 +25,7 @@ Partial Class Frm_Update_pBar
         Me.components = New System.ComponentModel.Container()
         Me.ProgressBar1 = New System.Windows.Forms.ProgressBar()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
-        Me.Panel_b0tton = New System.Windows.Forms.Panel()
+        Me.Panel_Bottom = New System.Windows.Forms.Panel()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Panel2 = New System.Windows.Forms.Panel()
         Me.Panel_Left = New System.Windows.Forms.Panel()
@@ -46,15 +46,15 @@ Partial Class Frm_Update_pBar
         '
         Me.Timer1.Interval = 10
         '
-        'Panel_b0tton
+        'Panel_Bottom
         '
-        Me.Panel_b0tton.BackColor = System.Drawing.Color.Gainsboro
-        Me.Panel_b0tton.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.Panel_b0tton.Location = New System.Drawing.Point(1, 67)
-        Me.Panel_b0tton.Margin = New System.Windows.Forms.Padding(4, 3, 4, 3)
-        Me.Panel_b0tton.Name = "Panel_b0tton"
-        Me.Panel_b0tton.Size = New System.Drawing.Size(763, 1)
-        Me.Panel_b0tton.TabIndex = 93
+        Me.Panel_Bottom.BackColor = System.Drawing.Color.Gainsboro
+        Me.Panel_Bottom.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.Panel_Bottom.Location = New System.Drawing.Point(1, 67)
+        Me.Panel_Bottom.Margin = New System.Windows.Forms.Padding(4, 3, 4, 3)
+        Me.Panel_Bottom.Name = "Panel_Bottom"
+        Me.Panel_Bottom.Size = New System.Drawing.Size(763, 1)
+        Me.Panel_Bottom.TabIndex = 93
         '
         'Label1
         '
@@ -101,7 +101,7 @@ Partial Class Frm_Update_pBar
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(765, 68)
         Me.Controls.Add(Me.ProgressBar1)
-        Me.Controls.Add(Me.Panel_b0tton)
+        Me.Controls.Add(Me.Panel_Bottom)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.Panel2)
         Me.Controls.Add(Me.Panel_Left)
@@ -116,7 +116,7 @@ Partial Class Frm_Update_pBar
     End Sub
     Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
-    Friend WithEvents Panel_b0tton As Panel
+    Friend WithEvents Panel_Bottom As Panel
     Friend WithEvents Label1 As Label
     Friend WithEvents Panel2 As Panel
     Friend WithEvents Panel_Left As Panel

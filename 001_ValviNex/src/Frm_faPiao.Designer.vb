@@ -61,7 +61,7 @@ Partial Class Frm_faPiao
         Me.Panel5 = New System.Windows.Forms.Panel()
         Me.Panel15 = New System.Windows.Forms.Panel()
         Me.Panel14 = New System.Windows.Forms.Panel()
-        Me.Tbxo_TotalXx = New System.Windows.Forms.TextBox()
+        Me.Tbox_TotalXx = New System.Windows.Forms.TextBox()
         Me.Label11 = New System.Windows.Forms.Label()
         Me.Tbox_TotalDX = New System.Windows.Forms.TextBox()
         Me.Label10 = New System.Windows.Forms.Label()
@@ -464,7 +464,7 @@ Partial Class Frm_faPiao
         '
         Me.Panel5.Controls.Add(Me.Panel15)
         Me.Panel5.Controls.Add(Me.Panel14)
-        Me.Panel5.Controls.Add(Me.Tbxo_TotalXx)
+        Me.Panel5.Controls.Add(Me.Tbox_TotalXx)
         Me.Panel5.Controls.Add(Me.Label11)
         Me.Panel5.Controls.Add(Me.Tbox_TotalDX)
         Me.Panel5.Controls.Add(Me.Label10)
@@ -493,14 +493,14 @@ Partial Class Frm_faPiao
         Me.Panel14.Size = New System.Drawing.Size(1088, 1)
         Me.Panel14.TabIndex = 11
         '
-        'Tbxo_TotalXx
+        'Tbox_TotalXx
         '
-        Me.Tbxo_TotalXx.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Tbxo_TotalXx.BackColor = System.Drawing.Color.White
-        Me.Tbxo_TotalXx.Location = New System.Drawing.Point(731, 16)
-        Me.Tbxo_TotalXx.Name = "Tbxo_TotalXx"
-        Me.Tbxo_TotalXx.Size = New System.Drawing.Size(320, 25)
-        Me.Tbxo_TotalXx.TabIndex = 10
+        Me.Tbox_TotalXx.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Tbox_TotalXx.BackColor = System.Drawing.Color.White
+        Me.Tbox_TotalXx.Location = New System.Drawing.Point(731, 16)
+        Me.Tbox_TotalXx.Name = "Tbox_TotalXx"
+        Me.Tbox_TotalXx.Size = New System.Drawing.Size(320, 25)
+        Me.Tbox_TotalXx.TabIndex = 10
         '
         'Label11
         '
@@ -952,7 +952,7 @@ Partial Class Frm_faPiao
     Friend WithEvents Tbox_fpMemo As TextBox
     Friend WithEvents Label12 As Label
     Friend WithEvents DbGrid As DataGridView
-    Friend WithEvents Tbxo_TotalXx As TextBox
+    Friend WithEvents Tbox_TotalXx As TextBox
     Friend WithEvents Label11 As Label
     Friend WithEvents Tbox_TotalDX As TextBox
     Friend WithEvents Label10 As Label

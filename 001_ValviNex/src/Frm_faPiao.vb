@@ -113,8 +113,8 @@ Public Class Frm_faPiao
         End If
         ' The parameters are untyped, so this addition is late-bound on whatever values the caller
         ' passes.
-        Tbxo_TotalXx.Text = total + tax
-        Dim Ftotal As Decimal = Tbxo_TotalXx.Text
+        Tbox_TotalXx.Text = total + tax
+        Dim Ftotal As Decimal = Tbox_TotalXx.Text
         Tbox_TotalDX.Text = RMBChinese(Convert.ToDouble(Ftotal))
     End Sub
     Private Sub js_Total() ' 金额计算，包含合计和折扣，行增删改均要更新 
@@ -134,8 +134,8 @@ Public Class Frm_faPiao
         DbGrid.Rows(DbGrid.Rows.Count - 1).Cells(5).Value = Stoal
         DbGrid.Rows(DbGrid.Rows.Count - 1).Cells(7).Value = Stax
 
-        Tbxo_TotalXx.Text = Stoal + Stax
-        Tbox_TotalDX.Text = RMBChinese(CDbl(Tbxo_TotalXx.Text))
+        Tbox_TotalXx.Text = Stoal + Stax
+        Tbox_TotalDX.Text = RMBChinese(CDbl(Tbox_TotalXx.Text))
         AddHandler DbGrid.CellValueChanged, AddressOf DbGrid_CellValueChanged
     End Sub
     ''' <summary>
@@ -155,7 +155,7 @@ Public Class Frm_faPiao
             Tbox_xfsbh.ReadOnly = True
 
             Tbox_fpMemo.ReadOnly = True
-            Tbxo_TotalXx.ReadOnly = True
+            Tbox_TotalXx.ReadOnly = True
             Tbox_TotalDX.ReadOnly = True
 
             For j = 0 To DbGrid.Columns.Count - 1
@@ -343,7 +343,7 @@ Public Class Frm_faPiao
         Lb_kpr.Text = "无"
         fp_rkzt = 0
 
-        Tbxo_TotalXx.Text = ""
+        Tbox_TotalXx.Text = ""
         Tbox_TotalDX.Text = ""
 
         Cmb_jxfplx.Visible = True
@@ -368,7 +368,7 @@ Public Class Frm_faPiao
         Tbox_xfmc.Enabled = True
         Tbox_xfsbh.ReadOnly = False
         Tbox_fpMemo.ReadOnly = False
-        Tbxo_TotalXx.ReadOnly = False
+        Tbox_TotalXx.ReadOnly = False
         Tbox_TotalDX.ReadOnly = False
 
         ' Every column becomes writable in add mode; columns 2 to 6 are tinted to mark the entry
@@ -412,7 +412,7 @@ Public Class Frm_faPiao
         Tbox_xfsbh.ReadOnly = True
 
         Tbox_fpMemo.ReadOnly = True
-        Tbxo_TotalXx.ReadOnly = True
+        Tbox_TotalXx.ReadOnly = True
         Tbox_TotalDX.ReadOnly = True
 
         For j = 0 To DbGrid.Columns.Count - 1

@@ -55,12 +55,12 @@ Public Class BillTests
                    Type(bill, 1, "商品B", "个", "1", "50", "13")
                    Assert.Equal({"200", "13%", "26"}, {5, 6, 7}.Select(Function(c) bill.DbGrid.Rows(0).Cells(c).Value.ToString()))
                    Assert.Equal({"3", "250", "32.5"}, {3, 5, 7}.Select(Function(c) bill.DbGrid.Rows(2).Cells(c).Value.ToString()))
-                   Assert.Equal("282.5", bill.Tbxo_TotalXx.Text)
+                   Assert.Equal("282.5", bill.Tbox_TotalXx.Text)
                    Assert.Equal("貳佰捌拾貳元伍角", bill.Tbox_TotalDX.Text)
                    ' An amount typed in gives the price and the tax.
                    Edit(bill.DbGrid, 1, 5, "60")
                    Assert.Equal({"60", "7.8"}, {4, 7}.Select(Function(c) bill.DbGrid.Rows(1).Cells(c).Value.ToString()))
-                   Assert.Equal("293.8", bill.Tbxo_TotalXx.Text)
+                   Assert.Equal("293.8", bill.Tbox_TotalXx.Text)
 
                    Dim number = bill.Tbox_fphm.Text
                    bill.Tbox_fphm.Text = ""
@@ -135,7 +135,7 @@ Public Class BillTests
                    Seed.Book()
                    Dim bill = Open(main, "", "00012345")
                    Assert.Equal({"商品B", "个", "5", "22", "110", "13%", "14.3"}, {0, 2, 3, 4, 5, 6, 7}.Select(Function(c) bill.DbGrid.Rows(0).Cells(c).Value.ToString()))
-                   Assert.Equal("124.3", bill.Tbxo_TotalXx.Text)
+                   Assert.Equal("124.3", bill.Tbox_TotalXx.Text)
                    Assert.Equal("供应商乙", bill.Tbox_xfmc.Text)
 
                    Edit(bill.DbGrid, 0, 2, "箱")

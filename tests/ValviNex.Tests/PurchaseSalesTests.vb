@@ -123,7 +123,7 @@ Public Class PurchaseSalesTests
                        Assert.Equal(kind.Item6, bill.Tbox_fphm.Text)
                        Assert.Equal(2, bill.DbGrid.Rows.Count)
                        Assert.Equal("合计", bill.DbGrid.Rows(1).Cells(0).Value)
-                       Assert.Equal(Convert.ToDecimal(shown(0).Cells("价税合计").Value), Convert.ToDecimal(bill.Tbxo_TotalXx.Text))
+                       Assert.Equal(Convert.ToDecimal(shown(0).Cells("价税合计").Value), Convert.ToDecimal(bill.Tbox_TotalXx.Text))
                    Next
                End Sub)
     End Sub
