@@ -69,7 +69,7 @@ Public Class Frm_Account
         Call Frm_Account_Load(Nothing, Nothing)
     End Sub
 
-    Private Sub DataGridView1_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles DbGrid.RowPostPaint
+    Private Sub DbGrid_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles DbGrid.RowPostPaint
         Dim dgv As DataGridView = TryCast(sender, DataGridView)
         If dgv IsNot Nothing Then
             Dim rowStr As String = (e.RowIndex + 1).ToString()
@@ -148,7 +148,7 @@ Public Class Frm_Account
         End Try
     End Sub
     '软件注册
-    Private Sub Btn_del_Click(sender As Object, e As EventArgs) Handles Btn_lic.Click
+    Private Sub Btn_lic_Click(sender As Object, e As EventArgs) Handles Btn_lic.Click
         Dim child As New Frm_license
         child.ShowDialog()
         child.Dispose()

@@ -8,7 +8,7 @@ Public Class Frm_Config
     ''' <summary>
     ''' Runs on Btn_save. Nothing is written unless both code and name are non-blank after trimming.
     ''' </summary>
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Btn_save.Click
+    Private Sub Btn_save_Click(sender As Object, e As EventArgs) Handles Btn_save.Click
 
 
         ' Input made only of spaces counts as empty.
@@ -183,7 +183,7 @@ Public Class Frm_Config
 
     End Sub
 
-    Private Sub Button_Save_Click(sender As Object, e As EventArgs) Handles Btn_exit.Click
+    Private Sub Btn_exit_Click(sender As Object, e As EventArgs) Handles Btn_exit.Click
         Me.Close()
     End Sub
 

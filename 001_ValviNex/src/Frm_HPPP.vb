@@ -4,7 +4,7 @@ Public Class Frm_HPPP
     Public Function Instance2(frm As Frm_TItem)
         Frm2 = frm
     End Function
-    Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs) Handles Btn_Close.Click
+    Private Sub Btn_Close_Click(sender As Object, e As EventArgs) Handles Btn_Close.Click
         Me.Close()
         Try
             frm_Main.TabControl.TabPages.Remove(frm_Main.TabControl.SelectedTab)
@@ -106,7 +106,7 @@ Public Class Frm_HPPP
             Call loaditem()
         End If
     End Sub
-    Private Sub DataGridView1_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles DbGrid.RowPostPaint
+    Private Sub DbGrid_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles DbGrid.RowPostPaint
         Dim dataGridView = TryCast(sender, DataGridView)
         If dataGridView IsNot Nothing Then
             ' Row headers show 1-based numbers: RowIndex 0 draws "1".

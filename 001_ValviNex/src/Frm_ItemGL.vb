@@ -104,11 +104,11 @@ Public Class Frm_ItemGL
     ''' <summary>
     ''' The move handlers ignore their arguments, so passing Nothing is enough.
     ''' </summary>
-    Private Sub DbGridY_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DbGridY.CellDoubleClick
+    Private Sub DbGridY_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DbGridY.CellDoubleClick
         Btn_lTOr_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub DbGridB_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbgridB.CellDoubleClick
+    Private Sub DbGridB_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbgridB.CellDoubleClick
         Btn_rTol_Click(Nothing, Nothing)
     End Sub
     Private Sub TB_Combox_TextChanged(sender As Object, e As EventArgs) Handles TB_Combox.TextChanged
@@ -191,7 +191,7 @@ Public Class Frm_ItemGL
         TB_Combox.Text = ""
     End Sub
 
-    Private Sub Form1_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
+    Private Sub Frm_ItemGL_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
         Tbox_itemname.Focus()
     End Sub
 

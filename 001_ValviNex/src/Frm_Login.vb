@@ -147,7 +147,7 @@ Public Class Frm_Login
         Me.Close()
     End Sub
 
-    Private Sub Button_quer_Click(sender As Object, e As EventArgs) Handles Btn_OK.Click
+    Private Sub Btn_OK_Click(sender As Object, e As EventArgs) Handles Btn_OK.Click
         If Cmb_Acc.Text = "" Then
             Exit Sub
         End If

@@ -141,7 +141,7 @@ Public Class Frm_Main
         If Not Lb_User.Font.Bold Then Lb_User.Font = New Font(Me.Font, FontStyle.Bold)
     End Sub
 
-    Private Sub TabControl1_Click(sender As Object, e As EventArgs) Handles TabControl.Click
+    Private Sub TabControl_Click(sender As Object, e As EventArgs) Handles TabControl.Click
         ' Click fires only on a user click, so SelectTab calls do not update P_TabSelindex.
         P_TabSelindex = TabControl.SelectedIndex
     End Sub

@@ -2,7 +2,7 @@ Imports System.Data.SQLite
 Imports ValviNex.DbHelper
 
 Public Class Frm_SupCust
-    Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs) Handles Btn_Close.Click
+    Private Sub Btn_Close_Click(sender As Object, e As EventArgs) Handles Btn_Close.Click
         Me.Close()
         Try
             Frm_Main.TabControl.TabPages.Remove(Frm_Main.TabControl.SelectedTab)
@@ -17,7 +17,7 @@ Public Class Frm_SupCust
 
     End Sub
 
-    Private Sub Frm_HPPP_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Frm_SupCust_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         loaditem()
     End Sub
 
@@ -65,7 +65,7 @@ Public Class Frm_SupCust
         End If
     End Sub
 
-    Private Sub DataGridView1_RowPostPaint(ByVal sender As Object, ByVal e As DataGridViewRowPostPaintEventArgs) Handles DbGrid.RowPostPaint
+    Private Sub DbGrid_RowPostPaint(ByVal sender As Object, ByVal e As DataGridViewRowPostPaintEventArgs) Handles DbGrid.RowPostPaint
         Dim dgv_Current As DataGridView = TryCast(sender, DataGridView)
         If dgv_Current IsNot Nothing Then
             ' RowIndex is zero-based, so the first row is numbered 1.

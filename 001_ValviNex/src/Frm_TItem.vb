@@ -243,7 +243,7 @@ Public Class Frm_TItem
         TB_Combox.Text = ""
     End Sub
 
-    Private Sub Form1_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
+    Private Sub Frm_TItem_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
         Tbox_itemname.Focus()
     End Sub
 
@@ -251,7 +251,7 @@ Public Class Frm_TItem
     ''' A right click selects the row and sets CurrentCell, so the delete menu removes the clicked
     ''' row.
     ''' </summary>
-    Private Sub dbgrid_CellMouseDown(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs) Handles DbGridY.CellMouseDown
+    Private Sub DbGridY_CellMouseDown(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs) Handles DbGridY.CellMouseDown
         If e.Button = MouseButtons.Right Then
             If (e.RowIndex >= 0 And e.ColumnIndex >= 0) Then
                 DbGridY.ClearSelection()

@@ -30,7 +30,7 @@ Public Class Frm_Update_pBar
     End Sub
 
 
-    Private Sub myWebclienta_DownloadProgressChanged(ByVal sender As Object, ByVal e As System.Net.DownloadProgressChangedEventArgs) Handles myWebclient.DownloadProgressChanged
+    Private Sub myWebclient_DownloadProgressChanged(ByVal sender As Object, ByVal e As System.Net.DownloadProgressChangedEventArgs) Handles myWebclient.DownloadProgressChanged
         xc1_xzl = e.ProgressPercentage
         Me.Label1.Text = Msg_txt
         Me.ProgressBar1.Value = CInt(xc1_xzl)

@@ -17,7 +17,7 @@ Public Class Frm_Wait
         d2 = db
     End Sub
 
-    Private Sub Frm_Msage_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub Frm_Wait_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' RunWorkerAsync throws if the worker is already busy, so the start is guarded.
         If Not bgWorker.IsBusy Then
             ' 启动后台任务

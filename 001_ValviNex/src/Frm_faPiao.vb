@@ -196,7 +196,7 @@ Public Class Frm_faPiao
     Private Sub DbGrid_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs) Handles DbGrid.CellBeginEdit
         e.Cancel = writing
     End Sub
-    Private Sub dataGridView_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles DbGrid.CellEndEdit
+    Private Sub DbGrid_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles DbGrid.CellEndEdit
         ' The last row is always the totals row, so an edit that ends on it is never written back
         ' to the database.
         If DbGrid.CurrentCell.RowIndex = DbGrid.Rows.Count - 1 Then
@@ -284,7 +284,7 @@ Public Class Frm_faPiao
     ''' <summary>
     ''' Paints a 1-based row number into the row header, so the totals row is numbered too.
     ''' </summary>
-    Private Sub DataGridView1_RowPostPaint(ByVal sender As Object, ByVal e As DataGridViewRowPostPaintEventArgs) Handles DbGrid.RowPostPaint
+    Private Sub DbGrid_RowPostPaint(ByVal sender As Object, ByVal e As DataGridViewRowPostPaintEventArgs) Handles DbGrid.RowPostPaint
         Dim dataGridView As DataGridView = TryCast(sender, DataGridView)
         If dataGridView IsNot Nothing Then
             Dim rowIdx As String = (e.RowIndex + 1).ToString()
@@ -428,7 +428,7 @@ Public Class Frm_faPiao
             End If
         Next
     End Sub
-    Private Sub dbgrid_CellMouseDown(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs) Handles DbGrid.CellMouseDown
+    Private Sub DbGrid_CellMouseDown(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs) Handles DbGrid.CellMouseDown
         ' The row menu is offered only while adding a bill in an editable grid.
         If DbGrid.ReadOnly = True Or AddEdit = "E" Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Right And e.RowIndex >= 0 And e.ColumnIndex >= 0 Then
