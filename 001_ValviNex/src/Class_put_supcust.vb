@@ -21,23 +21,23 @@ Public Class Class_put_supcust
             Dim zhs As Integer = DbGrid.Rows.Count
             Dim jds As Integer = 0
             Dim asql As String = ""
-            Dim cust_code As String = ""
-            Dim abb_name As String = ""
+            Dim sup_name As String = ""
+            Dim sub_no As String = ""
             DbHelper.conOpen()
             For i = 0 To DbGrid.Rows.Count - 1
                 ' "SUP" reads the seller cells and "CUST" reads the buyer cells. Any other code
                 ' keeps the previous row's values.
                 Select Case SupCust
                     Case "SUP"
-                        abb_name = DbGrid.Rows(i).Cells(4).Value
-                        cust_code = DbGrid.Rows(i).Cells(5).Value
+                        sub_no = DbGrid.Rows(i).Cells(4).Value
+                        sup_name = DbGrid.Rows(i).Cells(5).Value
                     Case "CUST"
-                        abb_name = DbGrid.Rows(i).Cells(6).Value
-                        cust_code = DbGrid.Rows(i).Cells(7).Value
+                        sub_no = DbGrid.Rows(i).Cells(6).Value
+                        sup_name = DbGrid.Rows(i).Cells(7).Value
                 End Select
                 ' The name is looked up and stored trimmed, and an empty cell counts as "".
                 Dim sps As SQLiteParameter() = {
-                    New SQLiteParameter("@sup_name", If(cust_code, "").Trim)
+                    New SQLiteParameter("@sup_name", If(sup_name, "").Trim)
                 }
                 ' Duplicates are detected by name alone, so the same name under another tax ID is
                 ' skipped.
@@ -49,8 +49,8 @@ Public Class Class_put_supcust
                     ' receives the type code.
                     Dim sql As String = "INSERT INTO ar_supcustvip (sub_no,sup_name,cust_code) VALUES (@sub_no,@sup_name,@cust_code)"
                     Dim ips As SQLiteParameter() = {
-                        New SQLiteParameter("@sub_no", If(abb_name, "")),
-                        New SQLiteParameter("@sup_name", If(cust_code, "").Trim),
+                        New SQLiteParameter("@sub_no", If(sub_no, "")),
+                        New SQLiteParameter("@sup_name", If(sup_name, "").Trim),
                         New SQLiteParameter("@cust_code", If(SupCust, ""))
                     }
                     DbHelper.BeginTran()

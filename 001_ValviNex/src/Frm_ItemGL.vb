@@ -27,7 +27,7 @@ Public Class Frm_ItemGL
             Dim itemtb As DataTable
             ' GROUP BY gives each name once. An empty search box matches every non-null name,
             ' because the pattern becomes '%%'.
-            Dim Itemname As String = "SELECT [TItem_name] as 应税货物名称 
+            Dim sql As String = "SELECT [TItem_name] as 应税货物名称 
                        FROM [Invoices] 
                    Where TItem_name like '%' || @name || '%' 
                    Group by TItem_name "
@@ -36,7 +36,7 @@ Public Class Frm_ItemGL
             Dim parameters() As SQLiteParameter = {
             New SQLiteParameter("@name", Trim(Tbox_itemname.Text))
             }
-            itemtb = GetDataTable(Itemname, parameters.ToArray())
+            itemtb = GetDataTable(sql, parameters.ToArray())
             With DbGridY
                 .Rows.Clear()
                 .DefaultCellStyle.SelectionBackColor = PF_Color
@@ -115,14 +115,14 @@ Public Class Frm_ItemGL
         Try
             conOpen()
             ListBox1.Items.Clear()
-            Dim itemname As String = "SELECT   [TItem_name] as 应税货物名称 
+            Dim sql As String = "SELECT   [TItem_name] as 应税货物名称 
                           FROM [Invoices] where TItem_name like '%'|| @itemname || '%'
                           group by TItem_name "
 
             Dim parameters2() As SQLiteParameter = {
             New SQLiteParameter("@itemname", TB_Combox.Text)
             }
-            rd = GetReader(itemname, parameters2)
+            rd = GetReader(sql, parameters2)
 
             While rd.Read
                 ListBox1.Items.Add(rd(0))

@@ -223,14 +223,14 @@ Public Class Frm_faPiao
                             MessageBox.Show("该发票已入库，不能无效！", "提示", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Else
                             Dim rowIndex = e.RowIndex
-                            Dim unitValue = If(DbGrid.Rows(rowIndex).Cells(3).Value IsNot Nothing, DbGrid.Rows(rowIndex).Cells(3).Value.ToString(), "")
+                            Dim cellValue = If(DbGrid.Rows(rowIndex).Cells(3).Value IsNot Nothing, DbGrid.Rows(rowIndex).Cells(3).Value.ToString(), "")
                             Dim rowid = Convert.ToInt32(DbGrid.Rows(rowIndex).Cells(8).Value)
-                            UpdateInvoiceQuit(rowid, unitValue)
+                            UpdateInvoiceQuantity(rowid, cellValue)
 
                             rowIndex = e.RowIndex
-                            unitValue = If(DbGrid.Rows(rowIndex).Cells(4).Value IsNot Nothing, DbGrid.Rows(rowIndex).Cells(4).Value.ToString(), "")
+                            cellValue = If(DbGrid.Rows(rowIndex).Cells(4).Value IsNot Nothing, DbGrid.Rows(rowIndex).Cells(4).Value.ToString(), "")
                             rowid = Convert.ToInt32(DbGrid.Rows(rowIndex).Cells(8).Value)
-                            UpdateInvoicePrice(rowid, unitValue)
+                            UpdateInvoicePrice(rowid, cellValue)
                         End If
                 End Select
             Catch ex As Exception
@@ -255,10 +255,10 @@ Public Class Frm_faPiao
         DbHelper.ExecuTran()
         DbHelper.conClose()
     End Sub
-    Private Sub UpdateInvoiceQuit(ByVal invoiceId As Integer, ByVal unitValue As String)
+    Private Sub UpdateInvoiceQuantity(ByVal invoiceId As Integer, ByVal quantityValue As String)
         Dim sql As String = "UPDATE Invoices SET Quantity = @Quantity WHERE Id = @Id"
         Dim itmsp() As SQLite.SQLiteParameter = {
-        New SQLite.SQLiteParameter("@Quantity", unitValue),
+        New SQLite.SQLiteParameter("@Quantity", quantityValue),
         New SQLite.SQLiteParameter("@Id", invoiceId)
         }
 
@@ -268,10 +268,10 @@ Public Class Frm_faPiao
         DbHelper.ExecuTran()
         DbHelper.conClose()
     End Sub
-    Private Sub UpdateInvoicePrice(ByVal invoiceId As Integer, ByVal unitValue As String)
+    Private Sub UpdateInvoicePrice(ByVal invoiceId As Integer, ByVal priceValue As String)
         Dim sql As String = "UPDATE Invoices SET UnitPrice = @UnitPrice WHERE Id = @Id"
         Dim itmsp() As SQLite.SQLiteParameter = {
-        New SQLite.SQLiteParameter("@UnitPrice", unitValue),
+        New SQLite.SQLiteParameter("@UnitPrice", priceValue),
         New SQLite.SQLiteParameter("@Id", invoiceId)
         }
 
@@ -682,16 +682,16 @@ Public Class Frm_faPiao
 
                     '任何改变都会影响税额
                     If e.ColumnIndex = 3 Or e.ColumnIndex = 4 Then
-                        Dim ll3 As Double = Val(DbGrid.Rows(e.RowIndex).Cells(3).Value)
-                        Dim ll4 As Double = Val(DbGrid.Rows(e.RowIndex).Cells(4).Value)
-                        DbGrid.Rows(e.RowIndex).Cells(5).Value = ll3 * ll4
+                        Dim quantity As Double = Val(DbGrid.Rows(e.RowIndex).Cells(3).Value)
+                        Dim unitPrice As Double = Val(DbGrid.Rows(e.RowIndex).Cells(4).Value)
+                        DbGrid.Rows(e.RowIndex).Cells(5).Value = quantity * unitPrice
                     End If
                     '金额变化
                     If e.ColumnIndex = 5 Then
-                        Dim ll5 As Double = Val(DbGrid.Rows(e.RowIndex).Cells(5).Value)
-                        Dim ll3 As Double = Val(DbGrid.Rows(e.RowIndex).Cells(3).Value)
-                        If ll3 <> 0 Then
-                            DbGrid.Rows(e.RowIndex).Cells(4).Value = ll5 / ll3
+                        Dim amount As Double = Val(DbGrid.Rows(e.RowIndex).Cells(5).Value)
+                        Dim quantity As Double = Val(DbGrid.Rows(e.RowIndex).Cells(3).Value)
+                        If quantity <> 0 Then
+                            DbGrid.Rows(e.RowIndex).Cells(4).Value = amount / quantity
                         End If
                     End If
 

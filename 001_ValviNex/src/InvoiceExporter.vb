@@ -58,9 +58,9 @@ Public Class InvoiceExporter
             sht.Cells(7, 1).Value = dta.Rows(0)(4)
             ' 添加发票数据
             Dim t_quantity As Double = 0
-            Dim t_UnitPrice As Double = 0
             Dim t_Amount As Double = 0
             Dim t_TaxAmount As Double = 0
+            Dim t_TotalAmount As Double = 0
             For row As Integer = 0 To dta.Rows.Count - 1
                 sht.Cells(10 + row, 1).Value = dta.Rows(row)(8)
                 sht.Cells(10 + row, 2).Value = dta.Rows(row)(9)
@@ -74,18 +74,18 @@ Public Class InvoiceExporter
                 t_quantity += dta.Rows(row)(11)
                 ' Each total adds the same field that its footer column shows: index 13 goes to
                 ' column 6, 15 to column 8, and 16 to column 9.
-                t_UnitPrice += dta.Rows(row)(13)
-                t_Amount += dta.Rows(row)(15)
-                t_TaxAmount += dta.Rows(row)(16)
+                t_Amount += dta.Rows(row)(13)
+                t_TaxAmount += dta.Rows(row)(15)
+                t_TotalAmount += dta.Rows(row)(16)
             Next
             Dim ia As Integer = dta.Rows.Count
             ' The totals row sits directly below the data. For example, 3 lines fill rows 10 to 12
             ' and the totals go in row 13.
             sht.Cells(10 + ia, 1).Value = "合计"
             sht.Cells(10 + ia, 4).Value = t_quantity
-            sht.Cells(10 + ia, 6).Value = t_UnitPrice
-            sht.Cells(10 + ia, 8).Value = t_Amount
-            sht.Cells(10 + ia, 9).Value = t_TaxAmount
+            sht.Cells(10 + ia, 6).Value = t_Amount
+            sht.Cells(10 + ia, 8).Value = t_TaxAmount
+            sht.Cells(10 + ia, 9).Value = t_TotalAmount
             wbk.PrintPreview()
             DbHelper.conClose()
         Catch ex As Exception
