@@ -69,7 +69,7 @@ Public Class Class_JXCTable
             }
             ' The invoice list is read once up front. Marking rows posted inside the loop does not
             ' change the set being walked.
-            dtb = DbHelper.GetDataTable(strsql, param.ToArray())
+            dtb = DbHelper.GetDataTable(strsql, param)
             Dim i As Integer = 0
             Dim m As Integer = dtb.Rows.Count
             Dim goodsname As String
@@ -87,7 +87,7 @@ Public Class Class_JXCTable
                 param = New SQLiteParameter() {
                     New SQLiteParameter("@itemname", goodsname)
                 }
-                xtcsh.rd = DbHelper.GetReader(strsql, param.ToArray())
+                xtcsh.rd = DbHelper.GetReader(strsql, param)
                 ' Read on an empty result just returns False. HasRows below decides whether an
                 ' earlier balance exists.
                 xtcsh.rd.Read()
@@ -282,7 +282,7 @@ Public Class Class_JXCTable
                         }
                 End Select
                 DbHelper.conOpen()
-                DbHelper.ExecuteCommand(strsql, param.ToArray())
+                DbHelper.ExecuteCommand(strsql, param)
 
                 DbHelper.conOpen()
                 '已处理的发票进行标记jxcrktype=1
@@ -291,7 +291,7 @@ Public Class Class_JXCTable
                 param = New SQLiteParameter() {
                     New SQLiteParameter("@ID", invoiceId)
                 }
-                DbHelper.ExecuteCommand(strsql, param.ToArray())
+                DbHelper.ExecuteCommand(strsql, param)
 
                 i += 1
                 ' i / m is floating-point division, and m is at least 1 inside the loop. Example:

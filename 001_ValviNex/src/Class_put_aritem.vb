@@ -41,7 +41,7 @@ Public Class Class_put_aritem
             For i = 0 To DbGrid.Rows.Count - 1
                 ' Cell 11 is the goods or service name. It is used as the item key here and stored
                 ' again in TItem_name.
-                itemname = DbGrid.Rows(i).Cells(11).Value.ToString.Trim & ""
+                itemname = DbGrid.Rows(i).Cells(11).Value.ToString.Trim
                 asql = "SELECT item_name FROM ar_item_info WHERE item_name =@itemname "
                 Dim adpx As SQLiteParameter() = {
             New SQLiteParameter("@itemname", itemname)

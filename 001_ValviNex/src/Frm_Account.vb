@@ -62,7 +62,7 @@ Public Class Frm_Account
         Dim strsql As String = "delete   FROM Accountset where ACCCode=@code"
         Dim oParam = {New SQLiteParameter("@code", DbGrid.Rows(DbGrid.CurrentCell.RowIndex).Cells(0).Value)}
         DbHelper.BeginTran() '事务开始
-        DbHelper.TranCmd(strsql, oParam.ToArray) '事务命令集
+        DbHelper.TranCmd(strsql, oParam) '事务命令集
 
         DbHelper.ExecuTran() '执行事务
         DbHelper.conClose()
@@ -103,7 +103,7 @@ Public Class Frm_Account
             DbHelper.conOpen()
             Dim strc As String = "select * from Accountset where ACCName=@name"
             Dim oParam = {New SQLiteParameter("@name", dbname)}
-            iterd = DbHelper.GetReader(strc, oParam.ToArray) '查询
+            iterd = DbHelper.GetReader(strc, oParam) '查询
             iterd.Read()
             ' Any existing row with this name stops the import before a code is taken.
             If iterd.HasRows = True Then
@@ -138,7 +138,7 @@ Public Class Frm_Account
                 New SQLiteParameter("@Conntion", path)
             }
             DbHelper.BeginTran() '事务开始
-            DbHelper.TranCmd(strc, oParam.ToArray) '事务命令集
+            DbHelper.TranCmd(strc, oParam) '事务命令集
             DbHelper.ExecuTran() '执行事务
             DbHelper.conClose()
             Call Frm_Account_Load(Nothing, Nothing)

@@ -12,7 +12,7 @@ Public Class Frm_Config
 
 
         ' Input made only of spaces counts as empty.
-        If Tbox_acccode.Text.ToString.Trim.Length < 1 Or Tbox_accname.Text.ToString.Trim.Length < 1 Then
+        If Tbox_acccode.Text.Trim.Length < 1 Or Tbox_accname.Text.Trim.Length < 1 Then
             MessageBox.Show("编码或名称不能为空！", "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
@@ -33,11 +33,6 @@ Public Class Frm_Config
         Dim strSQL As String
         Dim acc_code As String = Tbox_acccode.Text.Trim
         Dim acc_name As String = Tbox_accname.Text.Trim
-        Dim TxtServerIP1 As String = Trim(TxtServerIP.Text)
-        Dim TxtServerData1 As String = Trim(TxtServerData.Text)
-        Dim TxtUser1 As String = Trim(TxtUser.Text)
-        Dim TxtPw1 As String = (TxtPw.Text)
-        Dim ConntionStr As String = Trim(TxtServerIP1) & ";" & Trim(TxtServerData1) & ";" & Trim(TxtUser1) & ";" & TxtPw1
         Try
 
             ' New sets are always stored with State 1, and the file path goes into Conntion.
@@ -49,7 +44,7 @@ Public Class Frm_Config
                                 New SQLiteParameter("@Conntion", dbfilepath)
                                 }
             DbHelper.BeginTran()
-            DbHelper.TranCmd(strSQL, parameters.ToArray())
+            DbHelper.TranCmd(strSQL, parameters)
             DbHelper.ExecuTran()
             ' The master connection is closed before CreatACCount points DbHelper at the new file.
             DbHelper.conClose()

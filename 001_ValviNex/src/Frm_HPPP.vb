@@ -30,7 +30,7 @@ Public Class Frm_HPPP
             conOpen()
             Dim P(0) As SQLiteParameter
             P(0) = New SQLiteParameter("@name", Trim(TextBox_quer.Text))
-            Dim dt = GetDataTable(sql, P.ToArray())
+            Dim dt = GetDataTable(sql, P)
             With DbGrid
                 ' Clearing first makes the grid regenerate its single column from the alias, so
                 ' Columns(0) below is always the name.

@@ -36,7 +36,7 @@ Public Class Frm_ItemGL
             Dim parameters() As SQLiteParameter = {
             New SQLiteParameter("@name", Trim(Tbox_itemname.Text))
             }
-            itemtb = GetDataTable(sql, parameters.ToArray())
+            itemtb = GetDataTable(sql, parameters)
             With DbGridY
                 .Rows.Clear()
                 .DefaultCellStyle.SelectionBackColor = PF_Color

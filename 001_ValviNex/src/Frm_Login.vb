@@ -160,7 +160,7 @@ Public Class Frm_Login
             Dim Sqlstring As String = "SELECT Conntion FROM Accountset where ACCName=@name"
             Dim pars() As SQLiteParameter = {New SQLiteParameter("@name", Cmb_Acc.Text.Trim())}
 
-            iterd = GetReader(Sqlstring, pars.ToArray())
+            iterd = GetReader(Sqlstring, pars)
             ' A typed name with no entry leaves the file name empty: the missing-book message.
             Dim fileName As String = ""
             If iterd.Read() Then fileName = iterd(0).ToString
@@ -176,7 +176,7 @@ Public Class Frm_Login
             Sqlstring = "SELECT OperatorName, Password FROM Operators where OperatorName=@opername "
             pars = {New SQLiteParameter("@opername", Tbox_UserName.Text.Trim())}
 
-            rd = GetReader(Sqlstring, pars.ToArray())
+            rd = GetReader(Sqlstring, pars)
             rd.Read()
             If rd.HasRows = False Then
                 MessageBox.Show("登录用户名错误！", "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)

@@ -30,7 +30,7 @@ Public Class Frm_M_KC
             '库存数量：(0)         LBXX_kcsl
             '库存金额（不含税）：(0)    LBXX_kcje
             DbHelper.conOpen()
-            ' Each row seems to carry a running balance per item, so only the row with the highest
+            ' Each row carries a running balance per item, so only the row with the highest
             ' flow_id for each TItem_name is summed. For example, if item A has rows 3 (qty 10)
             ' and 7 (qty 4), it adds 4, not 14.
             xtcsh.rd = DbHelper.GetReader("SELECT  sum(a.K_Quantity) 库存数量,sum(a.K_Amount) 库存金额  From da_jxc_daysum a INNER JOIN (     Select MAX(flow_id) As max_flow_id, TItem_name     FROM da_jxc_daysum     GROUP BY TItem_name ) b ON a.flow_id = b.max_flow_id AND a.TItem_name = b.TItem_name")

@@ -27,7 +27,7 @@ Public Class Frm_UserPassword
                                      New SQLiteParameter("@poername", Tbox_OperName.Text.Trim)}
 
             DbHelper.BeginTran()
-            DbHelper.TranCmd(strSql, cmdParm.ToArray())
+            DbHelper.TranCmd(strSql, cmdParm)
             DbHelper.ExecuTran()
             DbHelper.conClose()
             Me.Close()

@@ -107,7 +107,7 @@ Public Class Frm_faPiao
         If DbGrid.Rows.Count > 0 Then
             Dim newRowIndex As Integer = DbGrid.Rows.Count - 1
             ' 设置合计行为不可编辑
-            DbGrid.Rows(DbGrid.Rows.Count - 1).ReadOnly = True
+            DbGrid.Rows(newRowIndex).ReadOnly = True
             ' 设置整行的背景颜色为灰色
             DbGrid.Rows(newRowIndex).DefaultCellStyle.BackColor = Color.LightGray
         End If

@@ -24,14 +24,14 @@ Public Class Frm_qxrk
             ' Both statements share one transaction, so the flag reset and the summary delete are
             ' committed together.
             DbHelper.BeginTran()
-            DbHelper.TranCmd(cmdText, cmpa.ToArray)
+            DbHelper.TranCmd(cmdText, cmpa)
 
             cmdText = "delete from da_jxc_daysum where date(InvoiceDate) >= date(@NowDate) And Date(InvoiceDate) <= Date(@EndDate) "
             cmpa = {
                 New SQLiteParameter("@NowDate", NowDate),
                 New SQLiteParameter("@EndDate", EndDate)
             }
-            DbHelper.TranCmd(cmdText, cmpa.ToArray)
+            DbHelper.TranCmd(cmdText, cmpa)
 
             DbHelper.ExecuTran()
             DbHelper.conClose()

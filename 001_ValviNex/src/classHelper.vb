@@ -19,7 +19,7 @@ Public Class DataGridHelper
             myWidth(i) = dbGrid.Columns(i).Width
 
             ' Đặt định dạng và căn chỉnh nếu cột là kiểu Decimal
-            If dbGrid.Columns(i).ValueType.Name.ToString = "Decimal" Then
+            If dbGrid.Columns(i).ValueType.Name = "Decimal" Then
                 dbGrid.Columns(i).DefaultCellStyle.Format = "N2"
                 dbGrid.Columns(i).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             End If

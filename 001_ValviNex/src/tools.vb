@@ -94,7 +94,7 @@ Public Class Class_report
             New SQLite.SQLiteParameter("@EndDate", EndDate),
             New SQLite.SQLiteParameter("@quer", Trim(TextBox_quer.Text))
         }
-            Dim dtb As DataTable = DbHelper.GetDataTable(RetrieveSQL, parameters.ToArray())
+            Dim dtb As DataTable = DbHelper.GetDataTable(RetrieveSQL, parameters)
             dtb.PrimaryKey = New DataColumn() {dtb.Columns("系统序号")}
             ' The filled DataTable needs no open connection, so it is closed before binding.
             DbHelper.conClose()

@@ -45,7 +45,6 @@ Module xtcsh
 
     Public Function AutoIDer(input As String, increment As String) As String
         input = Trim(input)
-        Dim result As String
         Dim numericPart As String = ""
         Dim textPart As String = ""
 
@@ -72,8 +71,7 @@ Module xtcsh
             newVersion = textPart & newVersion.PadLeft(numericPart.Length, "0"c)
         End If
 
-        result = newVersion
-        Return result
+        Return newVersion
     End Function
 
     Public Function IncrementNumber(number As String) As String
@@ -116,7 +114,6 @@ Module xtcsh
 
     Public Function CheckConsecutiveChars(str1 As String, str2 As String) As Boolean
         Dim minLength As Integer = Math.Min(str1.Length, str2.Length)
-        Dim result As Boolean
         Dim foundTrue As Boolean = False
 
         For i As Integer = 0 To minLength - 2
@@ -126,12 +123,7 @@ Module xtcsh
             End If
         Next
 
-        If foundTrue = True Then
-            result = True
-        Else
-            result = False
-        End If
-        Return result
+        Return foundTrue
     End Function
 
 
@@ -200,7 +192,7 @@ Module xtcsh
             ms.Flush()
             '使用Convert.ToBase64String(仅支持英文)将二进制流转换成字符串
             ReStr = Convert.ToBase64String(ms.GetBuffer, 0, CInt(ms.Length))
-        Catch generatedExceptionName As Exception
+        Catch ex As Exception
             ReStr = ""
         End Try
         Return ReStr
@@ -222,7 +214,7 @@ Module xtcsh
             Dim cs As New System.Security.Cryptography.CryptoStream(ms, my.CreateDecryptor, System.Security.Cryptography.CryptoStreamMode.Read)
             Dim sr As New System.IO.StreamReader(cs)
             ReStr = sr.ReadToEnd
-        Catch generatedExceptionName As Exception
+        Catch ex As Exception
             ReStr = ""
         End Try
         Return ReStr
@@ -321,8 +313,7 @@ Module xtcsh
 
         ' One generator for every call: a new one per call is seeded from the clock, and numbers
         ' made within the same moment would repeat.
-        Dim random As Random = OrderRandom
-        Dim randomNumber As String = random.Next(1000, 9999).ToString()
+        Dim randomNumber As String = OrderRandom.Next(1000, 9999).ToString()
 
         ' 将当前日期和时间与选择的日期拼接，再将随机数拼接，得到最后的新单号
         Dim orderNumber As String
